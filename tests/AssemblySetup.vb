@@ -1,0 +1,2 @@
+' WinForms tests hang when run in parallel.
+<Assembly: Xunit.CollectionBehavior(DisableTestParallelization:=True)>
