@@ -87,9 +87,9 @@ Public Class FormTransaction
         ToolTip1.SetToolTip(LblTime, tr("Seleziona ora pesata..."))
         ToolTip1.SetToolTip(LblDate, tr("Seleziona data pesata..."))
 
-        LblDescrLength.Text = tr("Lunghezza") & " (" & UM.Item(My.GlobalSettings.UMVOL) & "):"
-        LblDescrWidth.Text = tr("Larghezza") & " (" & UM.Item(My.GlobalSettings.UMVOL) & "):"
-        LblDescrHeight.Text = tr("Altezza") & " (" & UM.Item(My.GlobalSettings.UMVOL) & "):"
+        LblDescrLength.Text = tr("Lunghezza") & " (" & UM(My.GlobalSettings.UMVOL) & "):"
+        LblDescrWidth.Text = tr("Larghezza") & " (" & UM(My.GlobalSettings.UMVOL) & "):"
+        LblDescrHeight.Text = tr("Altezza") & " (" & UM(My.GlobalSettings.UMVOL) & "):"
 
 
     End Sub

@@ -251,6 +251,8 @@ Partial Public Class DataSetMain
                 Me.tableUserData.InitVars
             End If
         End If
+        Me.tableInportSettings = CType(MyBase.Tables("InportSettings"),InportSettingsDataTable)
+        If (initTable = true) AndAlso (Not (Me.tableInportSettings) Is Nothing) Then Me.tableInportSettings.InitVars
     End Sub
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -269,6 +271,8 @@ Partial Public Class DataSetMain
         MyBase.Tables.Add(Me.tableConnections)
         Me.tableUserData = New UserDataDataTable()
         MyBase.Tables.Add(Me.tableUserData)
+        Me.tableInportSettings = New InportSettingsDataTable()
+        MyBase.Tables.Add(Me.tableInportSettings)
     End Sub
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
