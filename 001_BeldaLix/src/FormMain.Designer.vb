@@ -105,6 +105,8 @@ Partial Class FormMain
         Me.ColDateTime.HeaderText = "Data/Ora"
         Me.ColDateTime.Name = "ColDateTime"
         Me.ColDateTime.ReadOnly = True
+        Me.ColDateTime.FillWeight = 180.0!
+        Me.ColDateTime.MinimumWidth = 130
         '
         'ColNet
         '
