@@ -49,7 +49,7 @@ Public Class LorroZoTests
             ' Progressive 1 came with a wrong checksum.
             Assert.Equal({2, 3}, rows.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("Progressive"))))
             Assert.Equal({1.5, 0.2, 1.7, 2.5, 0.3, 2.8}, rows.Rows.Cast(Of DataRow).SelectMany(Function(r) {r("Net"), r("Tare"), r("Gross")}).Select(Function(v) Math.Round(CDbl(v), 3)))
-            Assert.Equal({"A1", "Scale G", workstation}, {rows(0)("Code_1"), rows(0)("Device"), rows(0)("Workstation")})
+            Assert.Equal({"A1", "Scale G", workstation}, {rows.Rows(0)("Code_1"), rows.Rows(0)("Device"), rows.Rows(0)("Workstation")})
             Assert.Equal(0, CInt(Sql("SELECT Status FROM Connections WHERE Device = @p0", id)))
             Assert.True(device.WaitFor("DISCONNECTED"))
         End Using

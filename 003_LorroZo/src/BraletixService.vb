@@ -134,6 +134,8 @@ Public Class BraletixService
             Dim fields() As String = record.Split(";"c)
             Dim progressive As Integer = CInt(Val(fields(0)))
             If progressive = dev.Progressive Then Return
+            ' Progressive 0: the device (after a restart, say) has no weighing yet.
+            If progressive = 0 Then dev.Progressive = 0 : Return
 
             ' The device weighs in its own unit; the database holds kilograms.
             Dim factor As Decimal = If(dev.UnitMeasure = UM.GR, 1000D, 1D)
