@@ -54,14 +54,20 @@ Public Module Program
             conn.Open()
             Sql.NonQuery(conn, "PRAGMA busy_timeout=20000")
             If isNew Then
-                Sql.NonQuery(conn, "PRAGMA journal_mode=WAL")
-                If Scripts.ContainsKey(name) Then
-                    Console.WriteLine("creating " & name & " from " & Scripts(name))
-                    Dim script As String = IO.File.ReadAllText(Scripts(name))
-                    For Each stmt In Sql.Split(Text.RegularExpressions.Regex.Replace(script, "(?im)^\s*GO\s*$", ";"))
-                        Sql.NonQuery(conn, Sql.Rewrite(stmt))
-                    Next
-                End If
+                Try
+                    Sql.NonQuery(conn, "PRAGMA journal_mode=WAL")
+                    If Scripts.ContainsKey(name) Then
+                        Console.WriteLine("creating " & name & " from " & Scripts(name))
+                        Dim script As String = IO.File.ReadAllText(Scripts(name))
+                        For Each stmt In Sql.Split(Text.RegularExpressions.Regex.Replace(script, "(?im)^\s*GO\s*$", ";"))
+                            Sql.NonQuery(conn, Sql.Rewrite(stmt))
+                        Next
+                    End If
+                Catch
+                    conn.Dispose()
+                    IO.File.Delete(file)
+                    Throw
+                End Try
             End If
             Return conn
         End SyncLock

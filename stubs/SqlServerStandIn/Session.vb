@@ -38,7 +38,7 @@ Public Class Session
                         Case &H6 : w.Done(&HFD, &H20, 0, 0)
                         Case Else : Throw New InvalidDataException("unsupported TDS message type " & type)
                     End Select
-                Catch ex As Exception When Not TypeOf ex Is IOException
+                Catch ex As Exception
                     Console.Error.WriteLine("error: " & ex.Message)
                     w = New TdsWriter()
                     w.ErrorToken(ex.Message)
@@ -160,7 +160,10 @@ Public Class Session
             End If
             Dim prms As New List(Of SqliteParameter)
             For i As Integer = 2 To values.Count - 1
-                prms.Add(New SqliteParameter(values(i).Key, If(values(i).Value, DBNull.Value)))
+                Dim v As Object = If(values(i).Value, DBNull.Value)
+                ' Dates as text with all 7 decimals (SQLite's provider would keep milliseconds only).
+                If TypeOf v Is DateTime Then v = CDate(v).ToString("yyyy-MM-dd HH:mm:ss.FFFFFFF", Globalization.CultureInfo.InvariantCulture)
+                prms.Add(New SqliteParameter(values(i).Key, v))
             Next
             Dim ignored As Integer
             Dim ok As Boolean = Execute(CStr(values(0).Value), prms, w, &HFF, ignored)
@@ -225,7 +228,7 @@ Public Class Session
                             lastDone = w.Done(doneToken, &H1, 0, 0)
                     End Select
                 End Using
-            Catch ex As Exception When Not TypeOf ex Is IOException
+            Catch ex As Exception
                 Dim message As String = ex.Message.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries).Last()
                 Console.Error.WriteLine("statement failed: " & message & " in: " & stmt)
                 w.ErrorToken(message)
