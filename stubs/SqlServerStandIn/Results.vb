@@ -43,7 +43,11 @@ Public Module Results
             Dim col As Integer = i
             Dim first As Object = rows.Select(Function(r) r(col)).FirstOrDefault(Function(x) x IsNot Nothing)
             cols(i).Size = 0
-            If TypeOf first Is Long OrElse TypeOf first Is Integer Then cols(i).Kind = K.Int : cols(i).Size = 8
+            If TypeOf first Is Long OrElse TypeOf first Is Integer Then
+                ' int as SQL Server's COUNT/MAX of int give, bigint only when a value needs it.
+                cols(i).Kind = K.Int
+                cols(i).Size = If(rows.All(Function(r) Not TypeOf r(col) Is Long OrElse (CLng(r(col)) >= Integer.MinValue AndAlso CLng(r(col)) <= Integer.MaxValue)), 4, 8)
+            End If
             If TypeOf first Is Double Then cols(i).Kind = K.Flt : cols(i).Size = 8
             If TypeOf first Is Byte() Then cols(i).Kind = K.Bin : cols(i).Size = &HFFFF
             If TypeOf first Is DateTime Then cols(i).Kind = K.Dt
