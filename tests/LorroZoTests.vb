@@ -10,7 +10,7 @@ Imports Xunit
 ''' stand-in (stubs/DeviceStandIn), each device on its own loopback address.
 ''' </summary>
 Public Class LorroZoTests
-    Implements IClassFixture(Of SqlServerStandIn)
+    Implements IClassFixture(Of SqlServerStandIn), IDisposable
 
     Private ReadOnly connectionString As String
     Private ReadOnly workstation As String = Environment.MachineName
@@ -30,6 +30,11 @@ Public Class LorroZoTests
             Sql("DELETE FROM " & table)
         Next
         File.Delete(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "WebService.ini"))
+    End Sub
+
+    ''' <summary>Other tests of LorroZo's classes find the settings as they were.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        LorroZo.My.GlobalSettings.Reset()
     End Sub
 
     <Fact>
