@@ -106,7 +106,6 @@ Partial Class FormMain
         Me.ColDateTime.Name = "ColDateTime"
         Me.ColDateTime.ReadOnly = True
         Me.ColDateTime.FillWeight = 180.0!
-        Me.ColDateTime.MinimumWidth = 130
         '
         'ColNet
         '
