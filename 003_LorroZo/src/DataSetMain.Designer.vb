@@ -59,6 +59,9 @@ Partial Public Class DataSetMain
             If (Not (ds.Tables("UserData")) Is Nothing) Then
                 MyBase.Tables.Add(New UserDataDataTable(ds.Tables("UserData")))
             End If
+            If (Not (ds.Tables("InportSettings")) Is Nothing) Then
+                MyBase.Tables.Add(New InportSettingsDataTable(ds.Tables("InportSettings")))
+            End If
             Me.DataSetName = ds.DataSetName
             Me.Prefix = ds.Prefix
             Me.Namespace = ds.Namespace
@@ -194,6 +197,9 @@ Partial Public Class DataSetMain
             End If
             If (Not (ds.Tables("UserData")) Is Nothing) Then
                 MyBase.Tables.Add(New UserDataDataTable(ds.Tables("UserData")))
+            End If
+            If (Not (ds.Tables("InportSettings")) Is Nothing) Then
+                MyBase.Tables.Add(New InportSettingsDataTable(ds.Tables("InportSettings")))
             End If
             Me.DataSetName = ds.DataSetName
             Me.Prefix = ds.Prefix
