@@ -283,6 +283,7 @@ Public Class FormMain
                         nic.NetworkInterfaceType = NetworkInterfaceType.Wireless80211) AndAlso nic.OperationalStatus = OperationalStatus.Up Then
                     ' Add the NIC-title
                     Dim rowIndex As Integer = Me.DataGridNetworks.Rows.Add(nic.Description)
+                    macList.Add(nic.GetPhysicalAddress().ToString())
                     Me.DataGridNetworks.Rows(rowIndex).DefaultCellStyle.ForeColor = Me.ForeColor
                     Me.DataGridNetworks.Rows(rowIndex).DefaultCellStyle.Font = New Font(Me.DataGridNetworks.DefaultCellStyle.Font.FontFamily, Me.DataGridNetworks.DefaultCellStyle.Font.SizeInPoints, FontStyle.Bold)
                     ' Add NIC-name

@@ -62,7 +62,7 @@ Public Class TrueTypeFontInstaller
         Dim destFontFile = destFontDir & "\" & fiSourcePath.Name
 
         'Copy over the file.
-        My.Computer.FileSystem.CopyFile(sourcePath, destFontFile)
+        My.Computer.FileSystem.CopyFile(sourcePath, destFontFile, True)
 
         'Hook into the font library 
         'http://www.pinvoke.net/default.aspx/gdi32.AddFontResource

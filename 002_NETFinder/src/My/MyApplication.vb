@@ -42,8 +42,9 @@ Namespace My
                 tfi.InstallFont("Century Gothic", CenturyGothicBoldPath)
 
                 'REMOVE BOTH FILES
-                My.Computer.FileSystem.DeleteFile(CenturyGothicNormalPath, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
-                My.Computer.FileSystem.DeleteFile(CenturyGothicBoldPath, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                ' FileIO.FileSystem: Mono's My.Computer.FileSystem.DeleteFile with these options deletes a folder instead.
+                FileIO.FileSystem.DeleteFile(CenturyGothicNormalPath, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                FileIO.FileSystem.DeleteFile(CenturyGothicBoldPath, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
             End If
         End Sub
 
