@@ -237,7 +237,12 @@ Public Class FormMain
             ' Devices whose model is SAEL only beep and do not open a web page.
             If DataGridDevices(ColumnModel.Index, index).FormattedValue.ToString() <> "SAEL" Then
                 ' Starting an http URL opens it in the default browser.
-                System.Diagnostics.Process.Start("http://" + DataGridDevices(ColumnAddress.Index, index).FormattedValue.ToString())
+                ' Mono 6.8 cannot start an http URL by itself (mono/mono#19836): there xdg-open opens it.
+                If Environment.OSVersion.Platform = PlatformID.Unix Then
+                    System.Diagnostics.Process.Start("xdg-open", "http://" + DataGridDevices(ColumnAddress.Index, index).FormattedValue.ToString())
+                Else
+                    System.Diagnostics.Process.Start("http://" + DataGridDevices(ColumnAddress.Index, index).FormattedValue.ToString())
+                End If
             Else
                 Beep()
             End If
