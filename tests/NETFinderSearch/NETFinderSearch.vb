@@ -1,6 +1,7 @@
 ' Starts NETFinder's main window as its MyApplication does (Windows user, translation), clicks
 ' Search devices, and when the search has ended prints what the window shows: one line
-' "ROW|item|address|mac|model|wifi" per device, then "COUNT|<label>" and "PROGRESS|<bar>/<border>".
+' "NET|text" per row of the interface list, "ROW|item|address|mac|model|wifi" per device, then
+' "COUNT|<label>" and "PROGRESS|<bar>/<border>".
 ' tests/NETFinderTests.vb runs it inside a network namespace: ip netns exec NS mono NETFinderSearch.exe
 Imports System.Security.Principal
 Imports NET_Finder
@@ -22,6 +23,9 @@ Module NETFinderSearch
                                    If form.BtnSearch.Text.Contains(Translator.tr("Searching")) Then searching = True : Return
                                    If Not searching Then Return
                                    timer.Stop()
+                                   For Each row As DataGridViewRow In form.DataGridNetworks.Rows
+                                       Console.WriteLine("NET|" & row.Cells(0).Value)
+                                   Next
                                    For Each row As DataGridViewRow In form.DataGridDevices.Rows
                                        Console.WriteLine("ROW|" & String.Join("|", row.Cells(0).Value, row.Cells(1).Value, row.Cells(2).Value, row.Cells(3).Value, row.Cells(4).Value IsNot Nothing))
                                    Next
