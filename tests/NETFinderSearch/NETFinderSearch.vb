@@ -9,6 +9,8 @@ Imports NET_Finder
 Module NETFinderSearch
 
     Sub Main()
+        ' A search that never ends fails the test instead of holding it.
+        Dim watchdog As New Threading.Timer(Sub(state) Environment.Exit(2), Nothing, 120000, Threading.Timeout.Infinite)
         Threading.Thread.CurrentPrincipal = New WindowsPrincipal(WindowsIdentity.GetCurrent())
         Translator.SetDictionary()
         Dim form As New FormMain()
@@ -34,6 +36,7 @@ Module NETFinderSearch
                                    form.Close()
                                End Sub
         Application.Run(form)
+        GC.KeepAlive(watchdog)
     End Sub
 
 End Module
