@@ -20,6 +20,7 @@ Public Class FormMain
             Me.WindowState = My.Settings.WindowState
         End If
 
+        Me.BtnCamera.Visible = My.Settings.EnableSnapshots
         Me.SetApplicationColor(My.Settings.ClearStyle)
         Me.LoadTransactions()
     End Sub
@@ -147,6 +148,11 @@ Public Class FormMain
         Me.DgvTransactions.DefaultCellStyle.SelectionForeColor = fore
         Me.DgvTransactions.ColumnHeadersDefaultCellStyle.BackColor = header
         Me.DgvTransactions.ColumnHeadersDefaultCellStyle.ForeColor = fore
+
+        ' Each toolbar button takes the image of its theme: BtnXxx_Clear or BtnXxx_Dark.
+        For Each btn As Button In Me.FlpToolbar.Controls
+            btn.Image = CType(My.Resources.ResourceManager.GetObject(btn.Name & If(clearStyle, "_Clear", "_Dark")), Image)
+        Next
     End Sub
 
 End Class
