@@ -119,6 +119,192 @@ Public Class FormMain
     End Sub
 
     ''' <summary>
+    ''' The columns that FormSettings' ChbShowColumn* boxes and the ShowColumn* settings share.
+    ''' </summary>
+    Private Shared ReadOnly SettingsColumns() As String = {"DateTime", "Net", "Tare", "Gross", "Code_1", "Code_2", "Code_3", "Code_4",
+        "Code_5", "Code_6", "Code_7", "Code_8", "Progressive", "Platform", "Pieces", "Pmu", "Width", "Length", "Height", "Volume",
+        "Device", "Workstation"}
+
+    Private Sub BtnAdd_Click(sender As Object, e As System.EventArgs) Handles BtnAdd.Click
+        Dim data As New DataSetMain.TransactionsDataTable()
+        Dim row As DataSetMain.TransactionsRow = data.NewTransactionsRow()
+        row.DateTime = Now
+        If Me.EditTransaction(row, CType(sender, Control), tr("Nuova pesata")) Then
+            data.AddTransactionsRow(row)
+            Me.SaveTransaction(data, row)
+        End If
+    End Sub
+
+    Private Sub BtnEdit_Click(sender As Object, e As System.EventArgs) Handles BtnEdit.Click
+        If Me.TransactionsBindingSource.Current Is Nothing Then Exit Sub
+        ' The list's queries leave Snapshot out while the UPDATE writes it: the whole row is read
+        ' again, snapshot included, so that an edit keeps it.
+        Dim data As New DataSetMain.TransactionsDataTable()
+        Me.TransactionsTableAdapter.FillSnapshot(data, CType(Me.TransactionsBindingSource.Current, DataRowView)("ID"))
+        If data.Count = 1 AndAlso Me.EditTransaction(data(0), CType(sender, Control), tr("Modifica pesata")) Then
+            Me.SaveTransaction(data, data(0))
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' FormTransaction with the row's values; on OK they are written back into the row. The
+    ''' weight is the gross one when the list shows the gross weight and not the net one.
+    ''' </summary>
+    Private Function EditTransaction(row As DataSetMain.TransactionsRow, button As Control, title As String) As Boolean
+        Dim gross As Boolean = My.Settings.ShowColumnGross AndAlso Not My.Settings.ShowColumnNet
+        Dim frm As New FormTransaction()
+        frm.Text = title
+        frm.TransactionDateTime = row.DateTime
+        frm.LblWeight.Text = If(gross, tr("Lordo (kg):"), tr("Netto (kg):"))
+        frm.LblDescrCode_1.Text = My.GlobalSettings.AliasCode_1 & ":"
+        frm.LblDescrCode_2.Text = My.GlobalSettings.AliasCode_2 & ":"
+        Dim list As New DataSetMain.TransactionsDataTable()
+        Me.TransactionsTableAdapter.FillDevices(list)
+        For Each item As DataSetMain.TransactionsRow In list
+            If Not item.IsDeviceNull Then frm.CmbDevice.Items.Add(item.Device)
+        Next
+        Me.TransactionsTableAdapter.FillWorkstations(list)
+        For Each item As DataSetMain.TransactionsRow In list
+            If Not item.IsWorkstationNull Then frm.CmbWorkstation.Items.Add(item.Workstation)
+        Next
+        frm.CmbDevice.Text = row("Device").ToString()
+        frm.CmbWorkstation.Text = row("Workstation").ToString()
+        frm.TxbCode_1.Text = row("Code_1").ToString()
+        frm.TxbCode_2.Text = row("Code_2").ToString()
+        SetNumber(frm.NumProgressive, row("Progressive"))
+        SetNumber(frm.NumWeight, row(If(gross, "Gross", "Net")))
+        SetNumber(frm.NumTare, row("Tare"))
+        SetNumber(frm.NumPieces, row("Pieces"))
+        SetNumber(frm.NumLength, row("Length"))
+        SetNumber(frm.NumWidth, row("Width"))
+        SetNumber(frm.NumHeight, row("Height"))
+        ' The form glides in from the button and, on OK, out towards the list.
+        frm.Location = button.PointToScreen(Point.Empty)
+        frm.ClosePosition = Me.DgvTransactions.PointToScreen(Point.Empty)
+        If frm.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Return False
+
+        row.DateTime = frm.TransactionDateTime
+        row.Progressive = frm.NumProgressive.Value
+        row.Tare = frm.NumTare.Value
+        If gross Then
+            row.Gross = frm.NumWeight.Value
+            row.Net = frm.NumWeight.Value - frm.NumTare.Value
+        Else
+            row.Net = frm.NumWeight.Value
+            row.Gross = frm.NumWeight.Value + frm.NumTare.Value
+        End If
+        row.Code_1 = frm.TxbCode_1.Text
+        row.Code_2 = frm.TxbCode_2.Text
+        row.Device = frm.CmbDevice.Text
+        row.Workstation = frm.CmbWorkstation.Text
+        row.Pieces = frm.NumPieces.Value
+        row.Length = frm.NumLength.Value
+        row.Width = frm.NumWidth.Value
+        row.Height = frm.NumHeight.Value
+        Return True
+    End Function
+
+    Private Shared Sub SetNumber(box As NumericUpDown, value As Object)
+        If Not IsDBNull(value) Then box.Value = CDec(value)
+    End Sub
+
+    ''' <summary>
+    ''' Inserts or updates the row through TransactionsTableAdapter, reloads the list and selects it.
+    ''' </summary>
+    Private Sub SaveTransaction(data As DataSetMain.TransactionsDataTable, row As DataSetMain.TransactionsRow)
+        Try
+            Me.TransactionsTableAdapter.Update(data)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Information)
+        End Try
+        Me.LoadTransactions()
+        Me.TransactionsBindingSource.Position = Me.TransactionsBindingSource.Find("ID", row.ID)
+    End Sub
+
+    Private Sub BtnDelete_Click(sender As Object, e As System.EventArgs) Handles BtnDelete.Click
+        If Me.TransactionsBindingSource.Current Is Nothing Then Exit Sub
+        If MsgBox(tr("Eliminare la pesata selezionata?"), MsgBoxStyle.YesNo Or MsgBoxStyle.Question) <> MsgBoxResult.Yes Then Exit Sub
+        Dim position As Integer = Me.TransactionsBindingSource.Position
+        Try
+            Me.TransactionsTableAdapter.Delete(CType(Me.TransactionsBindingSource.Current, DataRowView)("ID"))
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Information)
+        End Try
+        Me.LoadTransactions()
+        Me.TransactionsBindingSource.Position = position
+    End Sub
+
+    Private Sub BtnFirst_Click(sender As Object, e As System.EventArgs) Handles BtnFirst.Click
+        Me.TransactionsBindingSource.MoveFirst()
+    End Sub
+
+    Private Sub BtnBack_Click(sender As Object, e As System.EventArgs) Handles BtnBack.Click
+        Me.TransactionsBindingSource.MovePrevious()
+    End Sub
+
+    Private Sub BtnNext_Click(sender As Object, e As System.EventArgs) Handles BtnNext.Click
+        Me.TransactionsBindingSource.MoveNext()
+    End Sub
+
+    Private Sub BtnLast_Click(sender As Object, e As System.EventArgs) Handles BtnLast.Click
+        Me.TransactionsBindingSource.MoveLast()
+    End Sub
+
+    Private Sub BtnRefresh_Click(sender As Object, e As System.EventArgs) Handles BtnRefresh.Click
+        Me.LoadTransactions()
+    End Sub
+
+    ''' <summary>
+    ''' FormSettings with the current values; on OK they are saved (My.Settings, GlobalSettings)
+    ''' and applied. Its database settings are saved as soon as they are confirmed: a new shared
+    ''' database (SaveAndRestartIsRequired) connects the list anew, new max records reload it.
+    ''' </summary>
+    Private Sub BtnSettings_Click(sender As Object, e As System.EventArgs) Handles BtnSettings.Click
+        Dim frm As New FormSettings()
+        Dim language As Integer = My.Languages.Current.Id
+        For Each lang In My.Languages.List
+            frm.CmbLanguage.Items.Add(lang.Name)
+        Next
+        frm.CmbLanguage.SelectedIndex = language
+        For Each printer As String In Printing.PrinterSettings.InstalledPrinters
+            frm.CmbPrinter.Items.Add(printer)
+        Next
+        frm.CmbPrinter.SelectedIndex = frm.CmbPrinter.Items.IndexOf(My.Settings.PrinterReport)
+        For i As Integer = 1 To 8
+            frm.Controls.Find("TxbAliasCode_" & i, True)(0).Text = CallByName(My.GlobalSettings, "AliasCode_" & i, CallType.Get)
+        Next
+        For Each column As String In SettingsColumns
+            CType(frm.Controls.Find("ChbShowColumn" & column, True)(0), CheckBox).Checked = My.Settings("ShowColumn" & column)
+        Next
+        frm.ChbClearStyle.Checked = My.Settings.ClearStyle
+        frm.ChbSnapshots.Checked = My.Settings.EnableSnapshots
+
+        If frm.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+            If frm.CmbPrinter.SelectedIndex >= 0 Then My.Settings.PrinterReport = frm.CmbPrinter.Text
+            For i As Integer = 1 To 8
+                CallByName(My.GlobalSettings, "AliasCode_" & i, CallType.Set, frm.Controls.Find("TxbAliasCode_" & i, True)(0).Text)
+            Next
+            For Each column As String In SettingsColumns
+                My.Settings("ShowColumn" & column) = CType(frm.Controls.Find("ChbShowColumn" & column, True)(0), CheckBox).Checked
+            Next
+            My.Settings.ClearStyle = frm.ChbClearStyle.Checked
+            My.Settings.EnableSnapshots = frm.ChbSnapshots.Checked
+            My.Settings.Save()
+            My.GlobalSettings.Save()
+        Else
+            ' The form switches the language and the theme while it is open.
+            My.Languages.SetCurrent(language)
+            Me.SetApplicationColor(My.Settings.ClearStyle)
+        End If
+
+        If frm.SaveAndRestartIsRequired Then
+            Me.TransactionsTableAdapter.Connection = New SqlClient.SqlConnection(My.Settings.DatabaseConnectionString)
+        End If
+        Me.BtnCamera.Visible = My.Settings.EnableSnapshots
+        Me.LoadTransactions()
+    End Sub
+
+    ''' <summary>
     ''' True: the light theme (My.Settings.ClearStyle); False: the dark one.
     ''' </summary>
     Public Sub SetApplicationColor(ByVal clearStyle As Boolean)

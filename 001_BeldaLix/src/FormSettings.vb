@@ -314,6 +314,7 @@ Public Class FormSettings
                 My.GlobalSettings.RemoteDatabaseName = frm.TxbDatabase.Text
                 My.GlobalSettings.RemoteDatabaseUser = frm.TxbUser.Text
                 My.GlobalSettings.RemoteDatabasePassword = frm.TxbPassword.Text
+                restartApplication = True
                 My.Settings.IndexMaxRecords = frm.CmbMaxRecords.SelectedIndex
 
                 My.Settings.Save()
