@@ -1,0 +1,264 @@
+Imports System.Data.SqlClient
+Imports System.Windows.Forms
+Imports BeldaLix
+Imports BeldaLix.DataSetMainTableAdapters
+Imports Xunit
+
+''' <summary>
+''' The client's toolbar jobs, each through FormMain's button and the forms it opens (add, edit,
+''' delete, move, refresh, settings), against the SQL Server stand-in. Modal dialogs are answered
+''' from a timer that runs inside their message loop.
+''' </summary>
+Public Class BeldaLixJobsTests
+    Implements IClassFixture(Of SqlServerStandIn)
+
+    Private ReadOnly db As SqlServerStandIn
+
+    Public Sub New(fixture As SqlServerStandIn)
+        db = fixture
+        BeldaLix.My.Languages.Initialize()
+        BeldaLix.My.GlobalSettings.Reset()
+        BeldaLix.My.GlobalSettings.Save()
+        BeldaLix.My.MySettings.Default("DatabaseConnectionString") = db.MainConnectionString
+    End Sub
+
+    ''' <summary>The main window with every weighing listed and both weights shown (net mode).</summary>
+    Private Shared Function ShowMain() As FormMain
+        Dim settings = BeldaLix.My.MySettings.Default
+        settings.IndexMaxRecords = 4
+        settings.ShowColumnNet = True
+        settings.ShowColumnGross = True
+        settings.ShowColumnTare = True
+        settings.ShowColumnCode_3 = False
+        settings.ClearStyle = False
+        settings.EnableSnapshots = False
+        settings.WindowState = FormWindowState.Normal
+        Dim main As FormMain = BeldaLix.My.MyProject.Forms.FormMain
+        main.Show()
+        Application.DoEvents()
+        Return main
+    End Function
+
+    Private Function AddWeighing(code As String, snapshot As Byte()) As Integer
+        Dim adapter As New TransactionsTableAdapter() With {.Connection = New SqlConnection(db.MainConnectionString)}
+        adapter.Insert(New Date(2026, 4, 1, 9, 30, 0), 20, 2, 22, code, "B", Nothing, Nothing, Nothing, Nothing, Nothing, Nothing,
+                       7, 1, 3, Nothing, Nothing, Nothing, Nothing, Nothing, "Scale 9", "WS 9", snapshot)
+        Return CInt(Scalar("SELECT MAX(ID) FROM Transactions"))
+    End Function
+
+    Private Function Scalar(sql As String, ParamArray values As Object()) As Object
+        Using connection As New SqlConnection(db.MainConnectionString)
+            connection.Open()
+            Dim command As New SqlCommand(sql, connection)
+            For i As Integer = 0 To values.Length - 1
+                command.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            Return command.ExecuteScalar()
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Once a modal loop shows a visible form of type T that matches (its Shown handler done),
+    ''' hands it to answer.
+    ''' </summary>
+    Private Shared Sub Answer(Of T As Form)(answer As Action(Of T), Optional match As Func(Of T, Boolean) = Nothing)
+        Dim timer As New Timer() With {.Interval = 50}
+        AddHandler timer.Tick,
+            Sub()
+                Dim shown = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible AndAlso (match Is Nothing OrElse match(f)))
+                If shown Is Nothing Then Return
+                timer.Stop()
+                answer(shown)
+            End Sub
+        timer.Start()
+    End Sub
+
+    Private Shared Sub AnswerMessageBox(result As DialogResult)
+        Answer(Of Form)(Sub(box) box.DialogResult = result, Function(f) f.GetType().Name = "MessageBoxForm")
+    End Sub
+
+    Private Shared Function CurrentId(main As FormMain) As Integer
+        Return CInt(CType(main.TransactionsBindingSource.Current, DataRowView)("ID"))
+    End Function
+
+    <Fact>
+    Public Sub Add_InsertsTheWeighingOfFormTransactionAndTheListSelectsIt()
+        AddWeighing("OLD", Nothing)
+        BeldaLix.My.GlobalSettings.AliasCode_1 = "Article"
+        BeldaLix.My.GlobalSettings.Save()
+        Dim main = ShowMain()
+        Try
+            Dim seen As FormTransaction = Nothing
+            Answer(Of FormTransaction)(
+                Sub(form)
+                    seen = form
+                    Assert.True(Math.Abs((form.TransactionDateTime - Now).TotalMinutes) < 1)
+                    Assert.Contains("Scale 9", form.CmbDevice.Items.Cast(Of String))
+                    Assert.Contains("WS 9", form.CmbWorkstation.Items.Cast(Of String))
+                    Assert.Equal("Article:", form.LblDescrCode_1.Text)
+                    Assert.Equal("Netto (kg):", form.LblWeight.Text)
+                    form.NumWeight.Value = 12.5D
+                    form.NumTare.Value = 2
+                    form.TxbCode_1.Text = "NEW"
+                    form.CmbDevice.Text = "Scale 9"
+                    form.BtnOk.PerformClick()
+                End Sub, Function(f) f.Opacity > 0.99)
+            main.BtnAdd.PerformClick()
+            Assert.NotNull(seen)
+
+            Dim id As Integer = CInt(Scalar("SELECT ID FROM Transactions WHERE Code_1 = @p0", "NEW"))
+            Assert.Equal(14.5, CDbl(Scalar("SELECT Gross FROM Transactions WHERE ID = @p0", id)))
+            Assert.Equal("Scale 9", Scalar("SELECT Device FROM Transactions WHERE ID = @p0", id))
+            Assert.Equal(id, CurrentId(main))
+        Finally
+            main.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Edit_UpdatesTheSelectedWeighingInGrossModeAndKeepsItsSnapshot()
+        Dim id As Integer = AddWeighing("EDIT", {1, 2, 3, 4})
+        Dim main = ShowMain()
+        Try
+            BeldaLix.My.MySettings.Default.ShowColumnNet = False
+            main.TransactionsBindingSource.Position = main.TransactionsBindingSource.Find("ID", id)
+            Answer(Of FormTransaction)(
+                Sub(form)
+                    Assert.Equal("Lordo (kg):", form.LblWeight.Text)
+                    Assert.Equal(22D, form.NumWeight.Value)
+                    Assert.Equal(New Date(2026, 4, 1, 9, 30, 0), form.TransactionDateTime)
+                    ' The tare rule of gross mode: the tare cannot go above the gross weight.
+                    form.NumWeight.Value = 30
+                    Assert.Equal(30D, form.NumTare.Maximum)
+                    form.NumTare.Value = 5
+                    form.TxbCode_1.Text = "EDITED"
+                    form.BtnOk.PerformClick()
+                End Sub, Function(f) f.Opacity > 0.99)
+            main.BtnEdit.PerformClick()
+
+            Assert.Equal("EDITED", Scalar("SELECT Code_1 FROM Transactions WHERE ID = @p0", id))
+            Assert.Equal(25.0, CDbl(Scalar("SELECT Net FROM Transactions WHERE ID = @p0", id)))
+            Assert.Equal(30.0, CDbl(Scalar("SELECT Gross FROM Transactions WHERE ID = @p0", id)))
+            Assert.Equal(New Byte() {1, 2, 3, 4}, Scalar("SELECT Snapshot FROM Transactions WHERE ID = @p0", id))
+            Assert.Equal(id, CurrentId(main))
+        Finally
+            main.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Delete_RemovesTheSelectedWeighingOnlyOnceTheUserConfirms()
+        Dim id As Integer = AddWeighing("DELETE", Nothing)
+        Dim main = ShowMain()
+        Try
+            main.TransactionsBindingSource.Position = main.TransactionsBindingSource.Find("ID", id)
+            AnswerMessageBox(DialogResult.No)
+            main.BtnDelete.PerformClick()
+            Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM Transactions WHERE ID = @p0", id)))
+
+            AnswerMessageBox(DialogResult.Yes)
+            main.BtnDelete.PerformClick()
+            Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM Transactions WHERE ID = @p0", id)))
+            Assert.Equal(-1, main.TransactionsBindingSource.Find("ID", id))
+        Finally
+            main.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub MoveAndRefresh_WalkTheListAndReloadIt()
+        AddWeighing("M1", Nothing)
+        AddWeighing("M2", Nothing)
+        Dim main = ShowMain()
+        Try
+            Dim source = main.TransactionsBindingSource
+            main.BtnLast.PerformClick()
+            Assert.Equal(source.Count - 1, source.Position)
+            main.BtnBack.PerformClick()
+            Assert.Equal(source.Count - 2, source.Position)
+            main.BtnFirst.PerformClick()
+            Assert.Equal(0, source.Position)
+            main.BtnNext.PerformClick()
+            Assert.Equal(1, source.Position)
+
+            Dim id As Integer = AddWeighing("LATER", Nothing)
+            Assert.Equal(-1, source.Find("ID", id))
+            main.BtnRefresh.PerformClick()
+            Assert.Equal(0, source.Find("ID", id))
+        Finally
+            main.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Settings_AreFilledFromTheCurrentValuesAndOnOkSavedAndAppliedToTheList()
+        Dim main = ShowMain()
+        Try
+            Answer(Of FormSettings)(
+                Sub(form)
+                    Assert.True(form.ChbShowColumnTare.Checked)
+                    Assert.False(form.ChbShowColumnCode_3.Checked)
+                    Assert.Equal("Codice 3", form.TxbAliasCode_3.Text)
+                    Assert.Equal(BeldaLix.My.Languages.List.Count, form.CmbLanguage.Items.Count)
+                    form.ChbShowColumnTare.Checked = False
+                    form.ChbShowColumnCode_3.Checked = True
+                    form.TxbAliasCode_3.Text = "Colour"
+                    form.ChbSnapshots.Checked = True
+                    form.BtnOk.PerformClick()
+                End Sub)
+            main.BtnSettings.PerformClick()
+
+            Assert.False(main.ColTare.Visible)
+            Assert.True(main.ColCode_3.Visible)
+            Assert.Equal("Colour", main.ColCode_3.HeaderText)
+            Assert.True(main.BtnCamera.Visible)
+            Assert.False(BeldaLix.My.MySettings.Default.ShowColumnTare)
+            BeldaLix.My.GlobalSettings.Load()
+            Assert.Equal("Colour", BeldaLix.My.GlobalSettings.AliasCode_3)
+        Finally
+            main.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DatabaseSettings_ANewSharedDatabaseRaisesTheRestartFlagAndTheListConnectsToIt()
+        Using other As New SqlServerStandIn()
+            Dim adapter As New TransactionsTableAdapter() With {.Connection = New SqlConnection(other.MainConnectionString)}
+            adapter.Insert(Now, 1, 0, 1, "SHARED", Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing,
+                           1, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, "Scale", "WS", Nothing)
+            ' The session that created the new database is closed: while it stays open, the stand-in
+            ' serves no other session.
+            SqlConnection.ClearPool(adapter.Connection)
+            AddWeighing("LOCAL", Nothing)
+            Dim main = ShowMain()
+            Try
+                Dim restart As Boolean = False
+                Answer(Of FormSettings)(
+                    Sub(form)
+                        Answer(Of FormDBSettings)(
+                            Sub(dbForm)
+                                dbForm.ChbRemoteDatabase.Checked = True
+                                dbForm.CmbServer.Text = "127.0.0.1," & other.Port
+                                dbForm.TxbDatabase.Text = "IXDEZO_DB"
+                                dbForm.TxbUser.Text = "sa"
+                                dbForm.TxbPassword.Text = "sa"
+                                dbForm.BtnOk.PerformClick()
+                            End Sub, Function(f) Not f.LblWait.Visible)
+                        form.BtnDatabaseSettings.PerformClick()
+                        restart = form.SaveAndRestartIsRequired
+                        form.BtnCancel.PerformClick()
+                    End Sub)
+                main.BtnSettings.PerformClick()
+
+                Assert.True(restart)
+                Dim codes = main.DataSetMain.Transactions.Cast(Of DataSetMain.TransactionsRow)().Select(Function(r) r.Code_1).ToList()
+                Assert.Equal({"SHARED"}, codes)
+            Finally
+                main.Close()
+                BeldaLix.My.GlobalSettings.Reset()
+                BeldaLix.My.GlobalSettings.Save()
+            End Try
+        End Using
+    End Sub
+
+End Class
