@@ -226,9 +226,6 @@ Public Class BeldaLixJobsTests
             Dim adapter As New TransactionsTableAdapter() With {.Connection = New SqlConnection(other.MainConnectionString)}
             adapter.Insert(Now, 1, 0, 1, "SHARED", Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing,
                            1, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, "Scale", "WS", Nothing)
-            ' The session that created the new database is closed: while it stays open, the stand-in
-            ' serves no other session.
-            SqlConnection.ClearPool(adapter.Connection)
             AddWeighing("LOCAL", Nothing)
             Dim main = ShowMain()
             Try

@@ -55,7 +55,6 @@ Public Module Program
             Sql.NonQuery(conn, "PRAGMA busy_timeout=20000")
             If isNew Then
                 Try
-                    Sql.NonQuery(conn, "PRAGMA journal_mode=WAL")
                     If Scripts.ContainsKey(name) Then
                         Console.WriteLine("creating " & name & " from " & Scripts(name))
                         Dim script As String = IO.File.ReadAllText(Scripts(name))
