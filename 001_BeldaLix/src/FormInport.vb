@@ -706,6 +706,7 @@ Public Class FormInport
                         "(Device LIKE '" & deviceName.Replace("'", "''") & "')"
 
                     'inserisco il nuovo record
+                    If Me.TransactionsBindingSource.Count = 0 Then
                     Dim NewRow As DataRowView = CType(Me.TransactionsBindingSource.AddNew, DataRowView)
                     NewRow.Item("DateTime") = timestamp
                     NewRow.Item("Net") = printedNetWeightValue
@@ -725,6 +726,7 @@ Public Class FormInport
 
                     Me.TransactionsBindingSource.EndEdit()
                     Me.TransactionsTableAdapter.Update(Me.DataSetMain.Transactions)
+                    End If
                     ' The start index is saved after every committed row. A cancel or a failure
                     ' therefore resumes after the last row written to Transactions, not at the
                     ' start of the batch.

@@ -155,4 +155,57 @@ Public Class FormMain
         Next
     End Sub
 
+    ''' <summary>
+    ''' The list as ReportManagement prints and exports it: the grid's shown columns and rows (all, or
+    ''' the selected ones when more than one is selected), the window's title, totals of the weights.
+    ''' </summary>
+    Private Function NewReport() As ReportManagement
+        Dim report As New ReportManagement()
+        report.Title = Me.Text
+        report.DataGrid = Me.DgvTransactions
+        report.SetColumnsWithTotal({ColNet.Index, ColTare.Index, ColGross.Index})
+        Return report
+    End Function
+
+    ''' <summary>The print button's choice: print on the report printer, or preview.</summary>
+    Friend ReadOnly MnuPrint As New ContextMenuStrip()
+
+    Private Sub BtnPrint_Click(sender As Object, e As EventArgs) Handles BtnPrint.Click
+        If MnuPrint.Items.Count = 0 Then
+            MnuPrint.Items.Add(tr("Stampa"), Nothing, Sub() Me.NewReport().Print())
+            MnuPrint.Items.Add(tr("Anteprima di stampa"), Nothing, Sub() Me.NewReport().Preview())
+        End If
+        MnuPrint.Show(BtnPrint, 0, BtnPrint.Height)
+    End Sub
+
+    Private Sub BtnSave_Click(sender As Object, e As EventArgs) Handles BtnSave.Click
+        Me.NewReport().ExportToFile()
+    End Sub
+
+    Private Sub BtnDownload_Click(sender As Object, e As EventArgs) Handles BtnDownload.Click
+        ' FormInport reloads the list (FormMain.LoadTransactions) after each import.
+        Using inport As New FormInport()
+            inport.ShowDialog(Me)
+        End Using
+    End Sub
+
+    Private Sub BtnCamera_Click(sender As Object, e As EventArgs) Handles BtnCamera.Click
+        If Me.TransactionsBindingSource.Current Is Nothing Then Exit Sub
+        Dim current As DataRowView = CType(Me.TransactionsBindingSource.Current, DataRowView)
+        Dim table As New DataSetMain.TransactionsDataTable()
+        Me.TransactionsTableAdapter.FillSnapshot(table, CInt(current.Item("ID")))
+        Using screenshots As New FormScreenshots()
+            If table.Count > 0 AndAlso Not table(0).IsSnapshotNull Then
+                screenshots.Snapshot = Image.FromStream(New IO.MemoryStream(table(0).Snapshot))
+            End If
+            ' In the order of LblImageTitle: No., date/time, net, tare, code 1, device, server.
+            screenshots.LblImageData.Text = String.Join(vbCrLf & vbCrLf, {current.Item("ID").ToString, current.Item("DateTime").ToString,
+                String.Format("{0:0.000}", current.Item("Net")), String.Format("{0:0.000}", current.Item("Tare")),
+                current.Item("Code_1").ToString, current.Item("Device").ToString, current.Item("Workstation").ToString})
+            screenshots.TitleBar.Text = tr("Istantanea")
+            screenshots.Location = New Point(Me.Left + (Me.Width - screenshots.Width) \ 2, Me.Top + (Me.Height - screenshots.Height) \ 2)
+            screenshots.ShowDialog(Me)
+        End Using
+    End Sub
+
 End Class

@@ -27,6 +27,7 @@ Partial Class FormScreenshots
         Me.PnlTitle = New System.Windows.Forms.Panel()
         Me.TitleBar = New System.Windows.Forms.Label()
         Me.BtnClose = New System.Windows.Forms.Button()
+        Me.BtnPrint = New System.Windows.Forms.Button()
         Me.PnlImage = New System.Windows.Forms.Panel()
         Me.LblImageTitle = New System.Windows.Forms.Label()
         Me.TlpImage = New System.Windows.Forms.TableLayoutPanel()
@@ -58,6 +59,7 @@ Partial Class FormScreenshots
         Me.PnlTitle.BackColor = System.Drawing.Color.FromArgb(CType(CType(35, Byte), Integer), CType(CType(35, Byte), Integer), CType(CType(35, Byte), Integer))
         Me.PnlTitle.Controls.Add(Me.TitleBar)
         Me.PnlTitle.Controls.Add(Me.BtnClose)
+        Me.PnlTitle.Controls.Add(Me.BtnPrint)
         Me.PnlTitle.Dock = System.Windows.Forms.DockStyle.Top
         Me.PnlTitle.ForeColor = System.Drawing.Color.White
         Me.PnlTitle.Location = New System.Drawing.Point(0, 0)
@@ -97,6 +99,22 @@ Partial Class FormScreenshots
         Me.BtnClose.TabStop = False
         Me.BtnClose.Text = "r"
         Me.BtnClose.UseVisualStyleBackColor = False
+        '
+        'BtnPrint
+        '
+        Me.BtnPrint.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.BtnPrint.BackgroundImage = Global.BeldaLix.My.Resources.Resources.BtnPrint_Dark
+        Me.BtnPrint.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
+        Me.BtnPrint.FlatAppearance.BorderSize = 0
+        Me.BtnPrint.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(50, Byte), Integer), CType(CType(50, Byte), Integer), CType(CType(50, Byte), Integer))
+        Me.BtnPrint.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.BtnPrint.Location = New System.Drawing.Point(732, 0)
+        Me.BtnPrint.Margin = New System.Windows.Forms.Padding(0)
+        Me.BtnPrint.Name = "BtnPrint"
+        Me.BtnPrint.Size = New System.Drawing.Size(31, 31)
+        Me.BtnPrint.TabIndex = 4
+        Me.BtnPrint.TabStop = False
+        Me.BtnPrint.UseVisualStyleBackColor = False
         '
         'PnlImage
         '
@@ -207,6 +225,7 @@ Partial Class FormScreenshots
     Friend WithEvents PnlTitle As Panel
     Friend WithEvents TitleBar As Label
     Friend WithEvents BtnClose As Button
+    Friend WithEvents BtnPrint As Button
     Friend WithEvents PnlImage As Panel
     Friend WithEvents LblImageTitle As Label
     Friend WithEvents TlpImage As TableLayoutPanel

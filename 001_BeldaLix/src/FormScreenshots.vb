@@ -4,6 +4,9 @@ Imports System.Drawing.Imaging
 
 Public Class FormScreenshots
 
+    ''' <summary>The chosen weighing's snapshot, shown and printed.</summary>
+    Public Property Snapshot As Image
+
 #Region "Stampa Immagine"
 
     Private Sub Print()
@@ -76,7 +79,7 @@ Public Class FormScreenshots
         Dim imageY As Integer = 50 ' Distanza dal titolo
         ' The image box is 50 shorter than the margin area, so the title and image together stay
         ' within the margins.
-        Dim printImage As Image = ScaleImage(Image.FromFile("C:\Users\utente\Pictures\Screenshots\Screenshot 086.jpg"), New Size(e.MarginBounds.Width, e.MarginBounds.Height - imageY), True)
+        Dim printImage As Image = ScaleImage(Snapshot, New Size(e.MarginBounds.Width, e.MarginBounds.Height - imageY), True)
         e.Graphics.DrawImage(printImage, e.MarginBounds.Left, e.MarginBounds.Top + imageY)
 
     End Sub
@@ -145,7 +148,7 @@ Public Class FormScreenshots
 
         LblImageTitle.Visible = True
 
-        PnlImage.BackgroundImage = Image.FromFile("C:\Users\utente\Pictures\Screenshots\Screenshot 086.jpg")
+        PnlImage.BackgroundImage = Snapshot
 
     End Sub
 
@@ -153,7 +156,7 @@ Public Class FormScreenshots
 
     End Sub
 
-    Private Sub BtnPrint_Click(sender As Object, e As EventArgs)
+    Private Sub BtnPrint_Click(sender As Object, e As EventArgs) Handles BtnPrint.Click
 
         Print()
 
