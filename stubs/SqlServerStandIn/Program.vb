@@ -50,7 +50,7 @@ Public Module Program
         Dim file As String = Path.Combine(DataDir, safe & ".sqlite")
         SyncLock CreateLock
             Dim isNew As Boolean = Not IO.File.Exists(file)
-            Dim conn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & file & ";Version=3")
+            Dim conn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & file & ";Version=3;Journal Mode=WAL")
             conn.Open()
             Sql.NonQuery(conn, "PRAGMA busy_timeout=20000")
             If isNew Then
