@@ -93,6 +93,8 @@ Public Class FormMain
         ColVolume.Visible = My.Settings.ShowColumnVolume
         ColDevice.Visible = My.Settings.ShowColumnDevice
         ColWorkstation.Visible = My.Settings.ShowColumnWorkstation
+        ' Fill widths follow a layout; Mono's grid makes none when only a column's visibility changes.
+        DgvTransactions.PerformLayout()
 
         ColDateTime.HeaderText = tr("Data/Ora")
         ColNet.HeaderText = tr("Peso Netto")
