@@ -119,6 +119,7 @@ Partial Class FormDate
         Me.BtnOk.Name = "BtnOk"
         Me.BtnOk.Size = New System.Drawing.Size(28, 28)
         Me.BtnOk.TabIndex = 32
+        Me.BtnOk.Text = "✔"
         Me.BtnOk.UseVisualStyleBackColor = True
         '
         'Calendar
