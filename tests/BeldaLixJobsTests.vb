@@ -43,39 +43,8 @@ Public Class BeldaLixJobsTests
         Dim adapter As New TransactionsTableAdapter() With {.Connection = New SqlConnection(db.MainConnectionString)}
         adapter.Insert(New Date(2026, 4, 1, 9, 30, 0), 20, 2, 22, code, "B", Nothing, Nothing, Nothing, Nothing, Nothing, Nothing,
                        7, 1, 3, Nothing, Nothing, Nothing, Nothing, Nothing, "Scale 9", "WS 9", snapshot)
-        Return CInt(Scalar("SELECT MAX(ID) FROM Transactions"))
+        Return CInt(Scalar(db.MainConnectionString, "SELECT MAX(ID) FROM Transactions"))
     End Function
-
-    Private Function Scalar(sql As String, ParamArray values As Object()) As Object
-        Using connection As New SqlConnection(db.MainConnectionString)
-            connection.Open()
-            Dim command As New SqlCommand(sql, connection)
-            For i As Integer = 0 To values.Length - 1
-                command.Parameters.AddWithValue("@p" & i, values(i))
-            Next
-            Return command.ExecuteScalar()
-        End Using
-    End Function
-
-    ''' <summary>
-    ''' Once a modal loop shows a visible form of type T that matches (its Shown handler done),
-    ''' hands it to answer.
-    ''' </summary>
-    Private Shared Sub Answer(Of T As Form)(answer As Action(Of T), Optional match As Func(Of T, Boolean) = Nothing)
-        Dim timer As New Timer() With {.Interval = 50}
-        AddHandler timer.Tick,
-            Sub()
-                Dim shown = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible AndAlso (match Is Nothing OrElse match(f)))
-                If shown Is Nothing Then Return
-                timer.Stop()
-                answer(shown)
-            End Sub
-        timer.Start()
-    End Sub
-
-    Private Shared Sub AnswerMessageBox(result As DialogResult)
-        Answer(Of Form)(Sub(box) box.DialogResult = result, Function(f) f.GetType().Name = "MessageBoxForm")
-    End Sub
 
     Private Shared Function CurrentId(main As FormMain) As Integer
         Return CInt(CType(main.TransactionsBindingSource.Current, DataRowView)("ID"))
@@ -106,9 +75,9 @@ Public Class BeldaLixJobsTests
             main.BtnAdd.PerformClick()
             Assert.NotNull(seen)
 
-            Dim id As Integer = CInt(Scalar("SELECT ID FROM Transactions WHERE Code_1 = @p0", "NEW"))
-            Assert.Equal(14.5, CDbl(Scalar("SELECT Gross FROM Transactions WHERE ID = @p0", id)))
-            Assert.Equal("Scale 9", Scalar("SELECT Device FROM Transactions WHERE ID = @p0", id))
+            Dim id As Integer = CInt(Scalar(db.MainConnectionString, "SELECT ID FROM Transactions WHERE Code_1 = @p0", "NEW"))
+            Assert.Equal(14.5, CDbl(Scalar(db.MainConnectionString, "SELECT Gross FROM Transactions WHERE ID = @p0", id)))
+            Assert.Equal("Scale 9", Scalar(db.MainConnectionString, "SELECT Device FROM Transactions WHERE ID = @p0", id))
             Assert.Equal(id, CurrentId(main))
         Finally
             main.Close()
@@ -136,10 +105,10 @@ Public Class BeldaLixJobsTests
                 End Sub, Function(f) f.Opacity > 0.99)
             main.BtnEdit.PerformClick()
 
-            Assert.Equal("EDITED", Scalar("SELECT Code_1 FROM Transactions WHERE ID = @p0", id))
-            Assert.Equal(25.0, CDbl(Scalar("SELECT Net FROM Transactions WHERE ID = @p0", id)))
-            Assert.Equal(30.0, CDbl(Scalar("SELECT Gross FROM Transactions WHERE ID = @p0", id)))
-            Assert.Equal(New Byte() {1, 2, 3, 4}, Scalar("SELECT Snapshot FROM Transactions WHERE ID = @p0", id))
+            Assert.Equal("EDITED", Scalar(db.MainConnectionString, "SELECT Code_1 FROM Transactions WHERE ID = @p0", id))
+            Assert.Equal(25.0, CDbl(Scalar(db.MainConnectionString, "SELECT Net FROM Transactions WHERE ID = @p0", id)))
+            Assert.Equal(30.0, CDbl(Scalar(db.MainConnectionString, "SELECT Gross FROM Transactions WHERE ID = @p0", id)))
+            Assert.Equal(New Byte() {1, 2, 3, 4}, Scalar(db.MainConnectionString, "SELECT Snapshot FROM Transactions WHERE ID = @p0", id))
             Assert.Equal(id, CurrentId(main))
         Finally
             main.Close()
@@ -154,11 +123,11 @@ Public Class BeldaLixJobsTests
             main.TransactionsBindingSource.Position = main.TransactionsBindingSource.Find("ID", id)
             AnswerMessageBox(DialogResult.No)
             main.BtnDelete.PerformClick()
-            Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM Transactions WHERE ID = @p0", id)))
+            Assert.Equal(1, CInt(Scalar(db.MainConnectionString, "SELECT COUNT(*) FROM Transactions WHERE ID = @p0", id)))
 
             AnswerMessageBox(DialogResult.Yes)
             main.BtnDelete.PerformClick()
-            Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM Transactions WHERE ID = @p0", id)))
+            Assert.Equal(0, CInt(Scalar(db.MainConnectionString, "SELECT COUNT(*) FROM Transactions WHERE ID = @p0", id)))
             Assert.Equal(-1, main.TransactionsBindingSource.Find("ID", id))
         Finally
             main.Close()

@@ -58,38 +58,6 @@ Public Class BeldaLixReportsTests
         Return main
     End Function
 
-    Private Shared Sub WaitUntil(condition As Func(Of Boolean), Optional seconds As Integer = 30)
-        Dim deadline As Date = Now.AddSeconds(seconds)
-        Do Until condition() OrElse Now > deadline
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-    End Sub
-
-    ''' <summary>
-    ''' Once a form of type T is shown and ready, runs answer on that form's own thread (the export
-    ''' shows its dialogs from a thread of its own).
-    ''' </summary>
-    Private Shared Sub WhenShown(Of T As Form)(ready As Func(Of T, Boolean), answer As Action(Of T))
-        Dim timer As New Timer() With {.Interval = 50}
-        AddHandler timer.Tick,
-            Sub()
-                Dim shown As T = Nothing
-                Try
-                    shown = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible AndAlso ready(f))
-                Catch ex As InvalidOperationException ' the collection changed under another thread
-                End Try
-                If shown Is Nothing Then Return
-                timer.Stop()
-                shown.BeginInvoke(Sub() answer(shown))
-            End Sub
-        timer.Start()
-    End Sub
-
-    Private Shared Function IsMessageBox(f As Form) As Boolean
-        Return f.GetType().Name = "MessageBoxForm"
-    End Function
-
     Private Shared Sub Click(control As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {EventArgs.Empty})
     End Sub
@@ -153,7 +121,7 @@ Public Class BeldaLixReportsTests
         Dim title As String = main.Text
         Dim document As PrintDocument = Nothing
         Dim pages As Integer = 0
-        WhenShown(Of PrintPreviewDialog)(Function(d) True,
+        Answer(Of PrintPreviewDialog)(
             Sub(d)
                 document = d.PrintPreviewControl.Document
                 ' The same document drawn again, as the preview draws it.
@@ -189,16 +157,16 @@ Public Class BeldaLixReportsTests
             For Each name As String In {"list.csv", "list.txt"}
                 Dim answered As Boolean = False
                 ' The save dialog: file type and name, then Save.
-                WhenShown(Of Form)(Function(f) f.Text = "Esportazione Dati",
+                Answer(Of Form)(
                     Sub(f)
                         Dim combos = f.Controls.OfType(Of ComboBox)().ToList()
                         combos.First(Function(c) c.Items.Count = 4 AndAlso c.Items(2).ToString().Contains("csv")).SelectedIndex = If(name.EndsWith(".csv"), 2, 3)
                         combos.First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = Path.Combine(folder, name)
                         f.AcceptButton.PerformClick()
-                    End Sub)
+                    End Sub, Function(f) f.Text = "Esportazione Dati")
                 ' CSV only: the separator, changed to tab.
                 If name.EndsWith(".csv") Then
-                    WhenShown(Of FormFieldSeparator)(Function(f) True,
+                    Answer(Of FormFieldSeparator)(
                         Sub(f)
                             f.BtnChange.PerformClick()
                             f.CmbSeparator.SelectedIndex = 1
@@ -206,11 +174,11 @@ Public Class BeldaLixReportsTests
                         End Sub)
                 End If
                 ' "Open the file?" No.
-                WhenShown(Of Form)(AddressOf IsMessageBox,
+                Answer(Of Form)(
                     Sub(f)
                         f.CancelButton.PerformClick()
                         answered = True
-                    End Sub)
+                    End Sub, AddressOf IsMessageBox)
                 main.BtnSave.PerformClick()
                 WaitUntil(Function() answered)
                 Assert.True(answered)
@@ -262,7 +230,7 @@ Public Class BeldaLixReportsTests
                 If inport Is Nothing Then Return
                 timer.Stop()
                 For run As Integer = 1 To 2
-                    WhenShown(Of FormInportSettings)(Function(s) s.PnlRemoteDatabase.Visible,
+                    Answer(Of FormInportSettings)(
                         Sub(s)
                             s.NumLastIndex.Value = 0
                             s.CmbServer.Text = "127.0.0.1," & db.Port
@@ -271,7 +239,7 @@ Public Class BeldaLixReportsTests
                             s.TxbPassword.Text = "sa"
                             s.CmbMaxRecords.SelectedIndex = 0
                             s.BtnOk.PerformClick()
-                        End Sub)
+                        End Sub, Function(s) s.PnlRemoteDatabase.Visible)
                     Click(inport.LblSettings)
                     inport.BtnInport.PerformClick()
                     WaitUntil(Function() inport.LblStatus.Text = done, 60)
@@ -314,7 +282,7 @@ Public Class BeldaLixReportsTests
         Dim main As FormMain = ShowMain()
         Dim shownImage As Bitmap = Nothing
         Dim data As String = Nothing
-        WhenShown(Of FormScreenshots)(Function(f) True,
+        Answer(Of FormScreenshots)(
             Sub(f)
                 shownImage = CType(f.PnlImage.BackgroundImage, Bitmap)
                 data = f.LblImageData.Text

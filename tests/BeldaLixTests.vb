@@ -23,14 +23,6 @@ Public Class BeldaLixTests
         BeldaLix.My.MySettings.Default("InportConnectionString") = db.InportConnectionString
     End Sub
 
-    Private Shared Sub WaitUntil(condition As Func(Of Boolean))
-        Dim deadline As Date = Now.AddSeconds(20)
-        Do Until condition() OrElse Now > deadline
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        Loop
-    End Sub
-
     <Fact>
     Public Sub ClientStarts_ShowsTheNewestWeighingsWithTheChosenColumnsAndAliases()
         Dim adapter As New TransactionsTableAdapter() With {.Connection = New SqlConnection(db.MainConnectionString)}

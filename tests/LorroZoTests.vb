@@ -27,7 +27,7 @@ Public Class LorroZoTests
         settings.ExportToFile = False
         connectionString = LorroZo.My.MySettings.Default.DatabaseConnectionString
         For Each table As String In {"Devices", "Connections", "Transactions", "UserData"}
-            Sql("DELETE FROM " & table)
+            Scalar(connectionString, "DELETE FROM " & table)
         Next
         File.Delete(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "WebService.ini"))
     End Sub
@@ -44,8 +44,8 @@ Public Class LorroZoTests
             Dim service As New LorroZo.BraletixService
             Run(service, "OnStart", New Object() {New String() {}})
             Try
-                WaitUntil(Function() Convert.ToString(Sql("SELECT Status FROM Connections WHERE Device = @p0 AND Workstation = @p1", id, workstation)) = "2")
-                WaitUntil(Function() CInt(Sql("SELECT COUNT(*) FROM Transactions")) = 2)
+                Assert.True(WaitUntil(Function() Convert.ToString(Scalar(connectionString, "SELECT Status FROM Connections WHERE Device = @p0 AND Workstation = @p1", id, workstation)) = "2"), "timed out")
+                Assert.True(WaitUntil(Function() CInt(Scalar(connectionString, "SELECT COUNT(*) FROM Transactions")) = 2), "timed out")
             Finally
                 Run(service, "OnStop")
             End Try
@@ -55,7 +55,7 @@ Public Class LorroZoTests
             Assert.Equal({2, 3}, rows.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("Progressive"))))
             Assert.Equal({1.5, 0.2, 1.7, 2.5, 0.3, 2.8}, rows.Rows.Cast(Of DataRow).SelectMany(Function(r) {r("Net"), r("Tare"), r("Gross")}).Select(Function(v) Math.Round(CDbl(v), 3)))
             Assert.Equal({"A1", "Scale G", workstation}, {rows.Rows(0)("Code_1"), rows.Rows(0)("Device"), rows.Rows(0)("Workstation")})
-            Assert.Equal(0, CInt(Sql("SELECT Status FROM Connections WHERE Device = @p0", id)))
+            Assert.Equal(0, CInt(Scalar(connectionString, "SELECT Status FROM Connections WHERE Device = @p0", id)))
             Assert.True(device.WaitFor("DISCONNECTED"))
         End Using
     End Sub
@@ -73,7 +73,7 @@ Public Class LorroZoTests
         settings.CurrentSeparator = 1     ' .
         Dim port As Integer = TestSupport.FreePort()
         TestSupport.WriteWebServiceIni(port)
-        Sql("INSERT INTO UserData (Code, Head_1, Text_1) VALUES (@p0, @p1, @p2)", "C1", "Lot", "Ready")
+        Scalar(connectionString, "INSERT INTO UserData (Code, Head_1, Text_1) VALUES (@p0, @p1, @p2)", "C1", "Lot", "Ready")
 
         Using listener As New HttpListener(), device As New DeviceStandIn("127.0.0.22", "12.5;0.5;C1")
             listener.Prefixes.Add("http://127.0.0.1:" & port & "/")
@@ -113,11 +113,7 @@ Public Class LorroZoTests
     End Sub
 
     Private Function AddDevice(name As String, ip As String, unit As Integer) As Integer
-        Return CInt(Sql("INSERT INTO Devices (Name, IP, UM, Status, Workstation, SnapshotUrl) VALUES (@p0, @p1, @p2, 2, @p3, ''); SELECT SCOPE_IDENTITY()", name, ip, unit, workstation))
-    End Function
-
-    Private Function Sql(text As String, ParamArray values() As Object) As Object
-        Return Query(text, values).Rows.Cast(Of DataRow).Select(Function(r) r(0)).FirstOrDefault()
+        Return CInt(Scalar(connectionString, "INSERT INTO Devices (Name, IP, UM, Status, Workstation, SnapshotUrl) VALUES (@p0, @p1, @p2, 2, @p3, ''); SELECT SCOPE_IDENTITY()", name, ip, unit, workstation))
     End Function
 
     Private Function Query(text As String, ParamArray values() As Object) As DataTable
@@ -133,14 +129,6 @@ Public Class LorroZoTests
             Return table
         End Using
     End Function
-
-    Private Shared Sub WaitUntil(condition As Func(Of Boolean))
-        Dim deadline As Date = Now.AddSeconds(20)
-        Do Until condition()
-            Assert.True(Now < deadline, "timed out")
-            Thread.Sleep(200)
-        Loop
-    End Sub
 
     ''' <summary>stubs/DeviceStandIn run as a process, its printed lines kept.</summary>
     Private Class DeviceStandIn
