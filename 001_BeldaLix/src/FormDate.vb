@@ -53,19 +53,7 @@ Public Class FormDate
 
     End Sub
 
-    Private Sub Btn_MouseLeave(sender As Object, e As System.EventArgs) Handles BtnOk.MouseLeave
-
-        'End of animation
-        Dim ButtonWorking = CType(sender, Button)
-        Do Until ButtonWorking.Height <= 28
-            ButtonWorking.Height -= 1
-            ButtonWorking.Width -= 1
-            ButtonWorking.Refresh()
-        Loop
-
-    End Sub
-
-    Private Sub Btn_MouseDown(sender As Object, e As System.EventArgs) Handles BtnOk.MouseDown
+    Private Sub Btn_MouseLeave(sender As Object, e As System.EventArgs) Handles BtnOk.MouseLeave, BtnOk.MouseDown
 
         'End of animation
         Dim ButtonWorking = CType(sender, Button)
