@@ -107,6 +107,28 @@ Public Class LorroZoTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Restart_WithTheDeviceHoldingItsWeighing_StoresNoSecondRow_NewWeighingIsStored()
+        Using device As New DeviceStandIn("127.0.0.23", "1500;200;A1")
+            AddDevice("Scale R", "127.0.0.23", 0)
+            Dim service As New LorroZo.BraletixService
+            Run(service, "OnStart", New Object() {New String() {}})
+            Assert.True(WaitUntil(Function() CInt(Scalar(connectionString, "SELECT COUNT(*) FROM Transactions")) = 1), "timed out")
+            Run(service, "OnStop")
+            service = New LorroZo.BraletixService
+            Run(service, "OnStart", New Object() {New String() {}})
+            Try
+                ' Polled every second, the device still answers Progressive 1.
+                Assert.False(WaitUntil(Function() CInt(Scalar(connectionString, "SELECT COUNT(*) FROM Transactions")) > 1, 5), "stored twice")
+                device.Add("2500;300;A2")
+                Assert.True(WaitUntil(Function() CInt(Scalar(connectionString, "SELECT COUNT(*) FROM Transactions")) = 2), "timed out")
+            Finally
+                Run(service, "OnStop")
+            End Try
+            Assert.Equal({1, 2}, Query("SELECT Progressive FROM Transactions ORDER BY ID").Rows.Cast(Of DataRow).Select(Function(r) CInt(r("Progressive"))))
+        End Using
+    End Sub
+
     ''' <summary>OnStart and OnStop as the service manager calls them.</summary>
     Private Shared Sub Run(service As LorroZo.BraletixService, name As String, Optional args As Object() = Nothing)
         service.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(service, args)
@@ -161,6 +183,11 @@ Public Class LorroZoTests
             Loop
             Return False
         End Function
+
+        ''' <summary>One more weighing, as a line typed on its standard input.</summary>
+        Public Sub Add(weighing As String)
+            process.StandardInput.WriteLine(weighing)
+        End Sub
 
         Public Sub Dispose() Implements IDisposable.Dispose
             process.Kill()

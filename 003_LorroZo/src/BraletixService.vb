@@ -29,7 +29,8 @@ Public Class BraletixService
                 Try
                     If row.Workstation = My.Computer.Name AndAlso row.Status <> STATUS.OFF Then
                         Dim dev As New DeviceList With {.ID = row.ID, .Name = row.Name, .Status = row.Status,
-                            .UnitMeasure = row.UM, .SnapshotUrl = row("SnapshotUrl").ToString, .Network = New NetworkConnection}
+                            .UnitMeasure = row.UM, .SnapshotUrl = row("SnapshotUrl").ToString, .Network = New NetworkConnection,
+                            .Progressive = LastProgressive(row.Name)}
                         AddHandler dev.Network.DataReceived, Sub(source, data) Device_DataReceived(dev, data)
                         AddHandler dev.Network.ConnectionChange, Sub(source, connection) Device_ConnectionChange(dev, connection)
                         AddHandler dev.Network.ErrorMessage, Sub(source, message) WriteLog(New Exception(dev.Name & " (" & source & "): " & message))
@@ -46,6 +47,16 @@ Public Class BraletixService
             WriteLog(ex)
         End Try
     End Sub
+
+    ''' <summary>The Progressive of the device's newest stored weighing (0 if none), so a restart stores nothing twice.</summary>
+    Private Function LastProgressive(ByVal device As String) As Integer
+        Using connection As New SqlClient.SqlConnection(My.Settings.DatabaseConnectionString),
+              command As New SqlClient.SqlCommand("SELECT TOP (1) Progressive FROM Transactions WHERE Device = @Device ORDER BY ID DESC", connection)
+            command.Parameters.AddWithValue("@Device", device)
+            connection.Open()
+            Return CInt(Val(Convert.ToString(command.ExecuteScalar)))
+        End Using
+    End Function
 
     Protected Overrides Sub OnStop()
         SyncLock devices
