@@ -129,6 +129,32 @@ Public Class LorroZoTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub WeighingExportedAfterAReconnect_HasItsDateInTheSameFormAsOneBeforeIt()
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "lorrozo-export-" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(folder)
+        LorroZo.My.GlobalSettings.ExportToFile = True
+        LorroZo.My.GlobalSettings.ExportDirectory = folder
+        Dim csv As String = Path.Combine(folder, "WEIGHTS.csv")
+        Dim device As New DeviceStandIn("127.0.0.24", "1500;200;A1")
+        AddDevice("Scale D", "127.0.0.24", 0)
+        Dim service As New LorroZo.BraletixService
+        Run(service, "OnStart", New Object() {New String() {}})
+        Try
+            Assert.True(WaitUntil(Function() File.Exists(csv)), "timed out")
+            ' The device drops and comes back still holding weighing 1, then weighs again.
+            device.Dispose()
+            device = New DeviceStandIn("127.0.0.24", "1500;200;A1", "2500;300;A2")
+            Assert.True(WaitUntil(Function() File.ReadAllLines(csv).Length = 2), "timed out")
+        Finally
+            Run(service, "OnStop")
+            device.Dispose()
+        End Try
+        Dim today As String = Date.Today.ToString("d", New Globalization.CultureInfo(LorroZo.My.Languages.Current.Code))
+        Assert.All(File.ReadAllLines(csv), Sub(line) Assert.StartsWith(today, line))
+        Directory.Delete(folder, True)
+    End Sub
+
     ''' <summary>OnStart and OnStop as the service manager calls them.</summary>
     Private Shared Sub Run(service As LorroZo.BraletixService, name As String, Optional args As Object() = Nothing)
         service.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(service, args)

@@ -123,6 +123,9 @@ Module MyTranslationManager
                     Dim name As String = table.Columns(Id).ColumnName
                     My.Application.ChangeCulture(name)
                     My.Application.ChangeUICulture(name)
+                    ' Threads that set no culture of their own (timers, sockets) take it too.
+                    CultureInfo.DefaultThreadCurrentCulture = My.Application.Culture
+                    CultureInfo.DefaultThreadCurrentUICulture = My.Application.UICulture
                     ' This is rebuilt on every switch, so it always matches the table's current
                     ' columns.
                     languageNames.Clear()
