@@ -157,10 +157,14 @@ Public Class NETFinderTests
     End Sub
 
     <Fact>
-    Public Sub PrinterChoice_FromThePrintColumnMenu_IsSaved()
-        Settings.Printer = ""
+    Public Sub PrinterChoice_RightClickInThePrintColumn_OpensTheMenuWhoseItemChangesTheSavedPrinter()
+        Settings.Printer = "PDF"
         Settings.Copies = 1
         Dim form As FormMain = ShowForm()
+        AddDevice(form, "10.77.0.12", "D8:B0:4C:00:00:02", "USR", "Ethernet")
+        Dim cell As Rectangle = form.DataGridDevices.GetCellDisplayRectangle(form.ColumnPrint.Index, 0, False)
+        Raise(form.DataGridDevices, "OnMouseClick", New MouseEventArgs(MouseButtons.Right, 1, cell.X + 5, cell.Y + 5, 0))
+        Assert.True(form.PrinterContextMenu.Visible)
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 200}
         AddHandler timer.Tick, Sub()
                                    Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) Not TypeOf f Is FormMain)

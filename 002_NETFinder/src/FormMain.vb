@@ -111,6 +111,8 @@ Public Class FormMain
     Private Sub DataGridDevices_CellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DataGridDevices.CellMouseClick
         If e.RowIndex >= 0 And e.ColumnIndex = ColumnPrint.Index Then
             PrintMacAddress(e.RowIndex)
+            ' Mono's DataGridView never shows a column's ContextMenuStrip: a right click opens the printer menu here.
+            If e.Button = MouseButtons.Right And Environment.OSVersion.Platform = PlatformID.Unix Then PrinterContextMenu.Show(Control.MousePosition)
         End If
     End Sub
 
