@@ -58,7 +58,7 @@ Public Class TrueTypeFontInstaller
 
         Dim fiSourcePath As New FileInfo(sourcePath)
         ' Only the file name is kept, so the font lands directly in the Windows fonts folder. The
-        ' copy throws instead of returning False when a file of that name is already there.
+        ' copy overwrites a file of that name that is already there.
         Dim destFontFile = destFontDir & "\" & fiSourcePath.Name
 
         'Copy over the file.
