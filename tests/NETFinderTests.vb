@@ -94,10 +94,7 @@ Public Class NETFinderTests
         Dim id As Integer = Process.GetCurrentProcess().Id Mod 100000
         Dim pc As String = "nfpc" & id, dev As String = "nfdev" & id
         Dim refused As String = Sh("ip netns add " & pc)
-        If refused.StartsWith("FAILED") Then
-            output.WriteLine("SKIPPED: ip netns is refused here, and the search may only run inside namespaces: " & refused)
-            Return
-        End If
+        If refused.StartsWith("FAILED") Then Assert.Fail("ip netns is refused here (run as root), and the search may only run inside namespaces: " & refused)
         Dim standIn As Process = Nothing
         Try
             ' The veth pair, the devices' four addresses, broadcast routes and this PC's name for DNS;
