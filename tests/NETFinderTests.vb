@@ -94,10 +94,7 @@ Public Class NETFinderTests
         Dim id As Integer = Process.GetCurrentProcess().Id Mod 100000
         Dim pc As String = "nfpc" & id, dev As String = "nfdev" & id
         Dim refused As String = Sh("ip netns add " & pc)
-        If refused.StartsWith("FAILED") Then
-            output.WriteLine("SKIPPED: ip netns is refused here, and the search may only run inside namespaces: " & refused)
-            Return
-        End If
+        If refused.StartsWith("FAILED") Then Assert.Fail("ip netns is refused here (run as root), and the search may only run inside namespaces: " & refused)
         Dim standIn As Process = Nothing
         Try
             ' The veth pair, the devices' four addresses, broadcast routes and this PC's name for DNS;
@@ -157,10 +154,14 @@ Public Class NETFinderTests
     End Sub
 
     <Fact>
-    Public Sub PrinterChoice_FromThePrintColumnMenu_IsSaved()
-        Settings.Printer = ""
+    Public Sub PrinterChoice_RightClickInThePrintColumn_OpensTheMenuWhoseItemChangesTheSavedPrinter()
+        Settings.Printer = "PDF"
         Settings.Copies = 1
         Dim form As FormMain = ShowForm()
+        AddDevice(form, "10.77.0.12", "D8:B0:4C:00:00:02", "USR", "Ethernet")
+        Dim cell As Rectangle = form.DataGridDevices.GetCellDisplayRectangle(form.ColumnPrint.Index, 0, False)
+        Raise(form.DataGridDevices, "OnMouseClick", New MouseEventArgs(MouseButtons.Right, 1, cell.X + 5, cell.Y + 5, 0))
+        Assert.True(form.PrinterContextMenu.Visible)
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 200}
         AddHandler timer.Tick, Sub()
                                    Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) Not TypeOf f Is FormMain)
