@@ -68,7 +68,12 @@ Public Class BeldaLixReportsTests
         Dim net As Integer = New Random().Next(100, 10000)
         AddWeighing(10.5F, 1.25F, 11.75F, "A")
         AddWeighing(net + 0.25F, 1.6F, 21.9F, "B")
+        ' More rows than an A4 page holds.
+        For i As Integer = 1 To 60
+            AddWeighing(0, 0, 0, "R" & i.ToString("00"))
+        Next
         Dim netTotal As String = (net + 10.75D).ToString()
+        settings.ShowColumnWorkstation = True
         settings.PrinterReport = "PDF"
         settings.PrinterSizeIndex = 2 ' A4
         settings.PrinterLandscape = False
@@ -102,6 +107,11 @@ Public Class BeldaLixReportsTests
         Dim totals As String = text.Split({vbLf}, StringSplitOptions.None).Single(Function(l) l.Contains("TOTALE"))
         Assert.Contains(2.85D.ToString(), totals)
         Assert.Contains(33.65D.ToString(), totals)
+        ' Every row once, over two pages, with the last visible column (Server) and the page numbers.
+        Assert.Equal(Enumerable.Range(1, 60).Select(Function(i) "R" & i.ToString("00")),
+                     System.Text.RegularExpressions.Regex.Matches(text, "\bR\d\d\b").Cast(Of System.Text.RegularExpressions.Match)().Select(Function(m) m.Value).OrderBy(Function(v) v))
+        Assert.Equal(62, System.Text.RegularExpressions.Regex.Matches(text, " WS\b").Count)
+        Assert.Contains("Pagina 2", text)
     End Sub
 
     Private Shared Function PdfText(path As String) As String

@@ -197,6 +197,12 @@ Public Class ReportManagement
 
     Private Sub Report_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs)
         Try
+            ' Mono's printer Graphics places text in points and lines in the page unit (1/100 inch),
+            ' and keeps its transform from page to page: in points scaled to 1/100 inch both agree.
+            If Not CType(sender, PrintDocument).PrintController.IsPreview Then
+                e.Graphics.PageUnit = GraphicsUnit.Point
+                e.Graphics.Transform = New Drawing2D.Matrix(0.72F, 0, 0, 0.72F, 0, 0)
+            End If
 
 #Region " Intestazione "
 
