@@ -162,6 +162,8 @@ Public Class BeldaLixReportsTests
         settings.CSVFieldSeparator = 0
         Dim folder As String = Path.Combine(Path.GetTempPath(), "export-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
+        ' An older list.txt, replaced after Yes to the overwrite question.
+        File.WriteAllLines(Path.Combine(folder, "list.txt"), {"old", "old", "old"})
         Dim main As FormMain = ShowMain()
         Try
             For Each name As String In {"list.csv", "list.txt"}
@@ -172,7 +174,14 @@ Public Class BeldaLixReportsTests
                         Dim combos = f.Controls.OfType(Of ComboBox)().ToList()
                         combos.First(Function(c) c.Items.Count = 4 AndAlso c.Items(2).ToString().Contains("csv")).SelectedIndex = If(name.EndsWith(".csv"), 2, 3)
                         combos.First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = Path.Combine(folder, name)
+                        If name.EndsWith(".txt") Then AnswerMessageBox(DialogResult.Yes)
                         f.AcceptButton.PerformClick()
+                        ' Then "Open the file?" No.
+                        Answer(Of Form)(
+                            Sub(box)
+                                box.CancelButton.PerformClick()
+                                answered = True
+                            End Sub, AddressOf IsMessageBox)
                     End Sub, Function(f) f.Text = "Esportazione Dati")
                 ' CSV only: the separator, changed to tab.
                 If name.EndsWith(".csv") Then
@@ -183,12 +192,6 @@ Public Class BeldaLixReportsTests
                             f.BtnOk.PerformClick()
                         End Sub)
                 End If
-                ' "Open the file?" No.
-                Answer(Of Form)(
-                    Sub(f)
-                        f.CancelButton.PerformClick()
-                        answered = True
-                    End Sub, AddressOf IsMessageBox)
                 main.BtnSave.PerformClick()
                 WaitUntil(Function() answered)
                 Assert.True(answered)

@@ -657,7 +657,8 @@ Public Class ReportManagement
             ' workbook instead of adding to the old one.
             If My.Computer.FileSystem.FileExists(file) Then
 
-                My.Computer.FileSystem.DeleteFile(file, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                ' FileIO.FileSystem: Mono's My.Computer.FileSystem.DeleteFile takes the file for a folder.
+                FileIO.FileSystem.DeleteFile(file, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
 
             End If
             ' The format is chosen from the file name with a case-sensitive match. Any other
