@@ -190,6 +190,37 @@ Public Class BeldaLixJobsTests
     End Sub
 
     <Fact>
+    Public Sub PageSettings_TheChosenMarginsAreSavedForTheNextStart()
+        Dim left As Integer = New Random().Next(10, 40)
+        ' As on a first start: the margins are the defaults of the settings, not yet those of user.config.
+        Dim values = BeldaLix.My.MySettings.Default.PropertyValues
+        values.Remove("PrinterMargins")
+        values.Add(New Configuration.SettingsPropertyValue(BeldaLix.My.MySettings.Default.Properties("PrinterMargins")))
+        Dim main = ShowMain()
+        Try
+            Answer(Of FormSettings)(
+                Sub(form)
+                    Answer(Of FormPageSettings)(
+                        Sub(page)
+                            page.NumMarginLeft.Value = left
+                            page.NumMarginBottom.Value = 12
+                            page.BtnOk.PerformClick()
+                        End Sub)
+                    form.BtnPageSettings.PerformClick()
+                    form.BtnOk.PerformClick()
+                End Sub)
+            main.BtnSettings.PerformClick()
+        Finally
+            main.Close()
+        End Try
+        ' The user.config that was written last, as the next start reads it.
+        Dim saved As IO.FileInfo = New IO.DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)) _
+            .GetFiles("user.config", IO.SearchOption.AllDirectories).OrderBy(Function(f) f.LastWriteTime).Last()
+        Dim margins = XDocument.Load(saved.FullName).Descendants("setting").Single(Function(e) e.@name = "PrinterMargins").Descendants("string")
+        Assert.Equal({CInt(Math.Round(left * 3.937)).ToString(), "47"}, {margins(0).Value, margins(3).Value})
+    End Sub
+
+    <Fact>
     Public Sub DatabaseSettings_ANewSharedDatabaseRaisesTheRestartFlagAndTheListConnectsToIt()
         Using other As New SqlServerStandIn()
             Dim adapter As New TransactionsTableAdapter() With {.Connection = New SqlConnection(other.MainConnectionString)}

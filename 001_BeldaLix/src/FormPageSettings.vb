@@ -162,6 +162,8 @@ Public Class FormPageSettings
         My.Settings.PrinterMargins(1) = Me.pageMargins.Right.ToString
         My.Settings.PrinterMargins(2) = Me.pageMargins.Top.ToString
         My.Settings.PrinterMargins(3) = Me.pageMargins.Bottom.ToString
+        ' Mono saves a setting only when it is assigned, not when its collection changes in place.
+        My.Settings.PrinterMargins = My.Settings.PrinterMargins
         My.Settings.PrinterSizeIndex = Me.pageSizeIndex
         My.Settings.PrinterSizeCustom = Me.pageSizes(7)
     End Sub
