@@ -85,7 +85,7 @@ Public Class BeldaLixJobsTests
     End Sub
 
     <Fact>
-    Public Sub Edit_UpdatesTheSelectedWeighingInGrossModeAndKeepsItsSnapshot()
+    Public Sub Edit_UpdatesTheSelectedWeighingInGrossModeAndKeepsItsSnapshotAndEmptyFields()
         Dim id As Integer = AddWeighing("EDIT", {1, 2, 3, 4})
         Dim main = ShowMain()
         Try
@@ -109,6 +109,9 @@ Public Class BeldaLixJobsTests
             Assert.Equal(25.0, CDbl(Scalar(db.MainConnectionString, "SELECT Net FROM Transactions WHERE ID = @p0", id)))
             Assert.Equal(30.0, CDbl(Scalar(db.MainConnectionString, "SELECT Gross FROM Transactions WHERE ID = @p0", id)))
             Assert.Equal(New Byte() {1, 2, 3, 4}, Scalar(db.MainConnectionString, "SELECT Snapshot FROM Transactions WHERE ID = @p0", id))
+            ' Pieces held a value; Width, Length and Height were empty and stay so.
+            Assert.Equal(3.0, CDbl(Scalar(db.MainConnectionString, "SELECT Pieces FROM Transactions WHERE ID = @p0", id)))
+            Assert.Equal(0L, CLng(Scalar(db.MainConnectionString, "SELECT COUNT(*) FROM Transactions WHERE ID = @p0 AND (Width IS NOT NULL OR Length IS NOT NULL OR Height IS NOT NULL)", id)))
             Assert.Equal(id, CurrentId(main))
         Finally
             main.Close()

@@ -199,16 +199,25 @@ Public Class FormMain
         row.Code_2 = frm.TxbCode_2.Text
         row.Device = frm.CmbDevice.Text
         row.Workstation = frm.CmbWorkstation.Text
-        row.Pieces = frm.NumPieces.Value
-        row.Length = frm.NumLength.Value
-        row.Width = frm.NumWidth.Value
-        row.Height = frm.NumHeight.Value
+        row("Pieces") = GetNumber(frm.NumPieces, row("Pieces"))
+        row("Length") = GetNumber(frm.NumLength, row("Length"))
+        row("Width") = GetNumber(frm.NumWidth, row("Width"))
+        row("Height") = GetNumber(frm.NumHeight, row("Height"))
         Return True
     End Function
 
     Private Shared Sub SetNumber(box As NumericUpDown, value As Object)
         If Not IsDBNull(value) Then box.Value = CDec(value)
+        box.Tag = box.Value
     End Sub
+
+    ''' <summary>
+    ''' The box's value for the field, or the field's empty value (DBNull) as long as the box shows
+    ''' what it opened with.
+    ''' </summary>
+    Private Shared Function GetNumber(box As NumericUpDown, value As Object) As Object
+        Return If(IsDBNull(value) AndAlso box.Value = CDec(box.Tag), value, box.Value)
+    End Function
 
     ''' <summary>
     ''' Inserts or updates the row through TransactionsTableAdapter, reloads the list and selects it.
