@@ -119,6 +119,41 @@ Public Class BeldaLixJobsTests
     End Sub
 
     <Fact>
+    Public Sub English_ChosenInTheSettings_TranslatesTheListAndTheFormsAndKeepsTheTareRuleOfGrossMode()
+        Dim id As Integer = AddWeighing("EN", Nothing)
+        Dim main = ShowMain()
+        Try
+            BeldaLix.My.MySettings.Default.ShowColumnNet = False
+            Dim title As String = Nothing
+            Answer(Of FormSettings)(
+                Sub(form)
+                    form.CmbLanguage.SelectedIndex = 1
+                    title = form.Text
+                    form.BtnOk.PerformClick()
+                End Sub)
+            main.BtnSettings.PerformClick()
+            Assert.Equal("Ixdezo PC Recorder settings", title)
+            Assert.Equal("Gross Weight", main.ColGross.HeaderText)
+
+            main.TransactionsBindingSource.Position = main.TransactionsBindingSource.Find("ID", id)
+            Dim label As String = Nothing, tareMaximum As Decimal
+            Answer(Of FormTransaction)(
+                Sub(form)
+                    label = form.Label6.Text
+                    form.NumWeight.Value = 30
+                    tareMaximum = form.NumTare.Maximum
+                    form.BtnCancel.PerformClick()
+                End Sub, Function(f) f.Opacity > 0.99)
+            main.BtnEdit.PerformClick()
+            ' The tare rule of gross mode: the tare cannot go above the gross weight.
+            Assert.Equal({"Tare (kg):", "30"}, {label, tareMaximum.ToString()})
+        Finally
+            BeldaLix.My.Languages.SetCurrent(0)
+            main.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Delete_RemovesTheSelectedWeighingOnlyOnceTheUserConfirms()
         Dim id As Integer = AddWeighing("DELETE", Nothing)
         Dim main = ShowMain()

@@ -82,7 +82,7 @@ Public Class SharedRulesTests
         languages.SetCurrent("en-US")
         Assert.Equal("en-US", languages.Current.Code)
         ' A text not in Translations.config is added and comes back as it is.
-        Assert.Equal("Peso netto", languages("Peso netto"))
+        Assert.Equal("Testo senza traduzione", languages("Testo senza traduzione"))
         languages.SetCurrent("xx-XX")
         Assert.Equal(0, languages.Current.Id)
         Assert.Equal("it-IT", languages.Current.Code)
