@@ -179,7 +179,7 @@ Public Class BeldaLixReportsTests
                         ' Then "Open the file?" No.
                         Answer(Of Form)(
                             Sub(box)
-                                box.CancelButton.PerformClick()
+                                box.DialogResult = DialogResult.No
                                 answered = True
                             End Sub, AddressOf IsMessageBox)
                     End Sub, Function(f) f.Text = "Esportazione Dati")
