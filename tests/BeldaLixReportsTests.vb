@@ -114,6 +114,33 @@ Public Class BeldaLixReportsTests
         Assert.Contains("Pagina 2", text)
     End Sub
 
+    <Fact>
+    Public Sub Print_ARowTallerThanAnEmptyPage_IsPrintedThereAndTheReportEnds()
+        AddWeighing(10.5F, 1.25F, 11.75F, String.Join(vbLf, Enumerable.Repeat("X", 25)))
+        AddWeighing(20.25F, 1.5F, 21.75F, "B")
+        Dim main As FormMain = ShowMain()
+        Try
+            ' The report of the print button, its pages drawn one by one as PrintDocument.Print does.
+            Dim flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic
+            Dim report As ReportManagement = CType(GetType(FormMain).GetMethod("NewReport", flags).Invoke(main, Nothing), ReportManagement)
+            GetType(ReportManagement).GetField("fontZoom", flags).SetValue(report, 1.0F)
+            GetType(ReportManagement).GetMethod("ResetCounters", flags).Invoke(report, Nothing)
+            Dim pages As Integer = 0
+            Dim more As Boolean = True
+            While more AndAlso pages < 10
+                Using page As New Bitmap(827, 500), g As Graphics = Graphics.FromImage(page)
+                    Dim e As New PrintPageEventArgs(g, New Rectangle(50, 50, 727, 400), New Rectangle(0, 0, 827, 500), New PageSettings())
+                    GetType(ReportManagement).GetMethod("Report_PrintPage", flags).Invoke(report, {New PrintDocument(), e})
+                    more = e.HasMorePages
+                End Using
+                pages += 1
+            End While
+            Assert.Equal(2, pages)
+        Finally
+            main.Close()
+        End Try
+    End Sub
+
     Private Shared Function PdfText(path As String) As String
         Using p As Process = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & path & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
             Dim s As String = p.StandardOutput.ReadToEnd()
@@ -157,7 +184,7 @@ Public Class BeldaLixReportsTests
 
     <Fact>
     Public Sub Export_WritesTheListToCsvWithTheChosenSeparatorAndToTxt()
-        AddWeighing(10.5F, 1.25F, 11.75F, "A1")
+        AddWeighing(10.5F, 1.25F, 11.75F, "A""1")
         AddWeighing(20.25F, 1.5F, 21.75F, "B22")
         settings.CSVFieldSeparator = 0
         Dim folder As String = Path.Combine(Path.GetTempPath(), "export-" & Guid.NewGuid().ToString("N"))
@@ -206,11 +233,13 @@ Public Class BeldaLixReportsTests
         Dim first As String() = csv(0).Split(ChrW(9))
         Assert.Equal("""" & 20.25F.ToString() & """", first(1))
         Assert.Equal("""B22""", first(4))
+        ' A quote inside a field is doubled.
+        Assert.Equal("""A""""1""", csv(1).Split(ChrW(9))(4))
         ' TXT: each field padded to its column's longest value and ended with ";".
         Dim txt As String() = File.ReadAllLines(Path.Combine(folder, "list.txt"))
         Assert.Equal(2, txt.Length)
         Assert.Contains("B22;", txt(0))
-        Assert.Contains("A1 ;", txt(1))
+        Assert.Contains("A""1;", txt(1))
         Assert.Equal(txt(0).Length, txt(1).Length)
         Directory.Delete(folder, True)
     End Sub
@@ -235,6 +264,7 @@ Public Class BeldaLixReportsTests
         Dim main As FormMain = ShowMain()
         Dim done As String = BeldaLix.MyTranslationManager.tr("Operazione terminata con successo...")
         Dim runs As Integer = 0
+        Dim keptOpen As Boolean = False
         ' Each run: settings (source database, start index 0), then the import, to its end.
         Dim timer As New Timer() With {.Interval = 100}
         AddHandler timer.Tick,
@@ -255,6 +285,8 @@ Public Class BeldaLixReportsTests
                         End Sub, Function(s) s.PnlRemoteDatabase.Visible)
                     Click(inport.LblSettings)
                     inport.BtnInport.PerformClick()
+                    ' Closed with the title-bar button while it imports, it stays open.
+                    If run = 1 Then inport.Close() : keptOpen = Not inport.IsDisposed AndAlso inport.Visible
                     WaitUntil(Function() inport.LblStatus.Text = done, 60)
                     If inport.LblStatus.Text = done Then runs += 1
                 Next
@@ -263,6 +295,7 @@ Public Class BeldaLixReportsTests
         timer.Start()
         Try
             main.BtnDownload.PerformClick()
+            Assert.True(keptOpen)
             Assert.Equal(2, runs)
             Dim imported = main.DataSetMain.Transactions.Cast(Of DataSetMain.TransactionsRow)().Where(Function(r) r.Device = "CWE").OrderBy(Function(r) r.Progressive).ToList()
             Assert.Equal({1, 2, 3}, imported.Select(Function(r) r.Progressive))

@@ -72,6 +72,12 @@ Public Class FormInport
     Private Sub FormInport_FormClosing(ByVal sender As Object, _
         ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
+        ' While Esci is disabled (an import and its update running) the form stays open, as with Esci.
+        If Not Me.BtnExit.Enabled Then
+            e.Cancel = True
+            Exit Sub
+        End If
+
         ' Stopped first, so that no later tick runs InitializeComponents and takes the lock again
         ' after it is released below.
         Me.TimerReadSettings.Stop()

@@ -193,6 +193,7 @@ Public Class ReportManagement
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
+        dlg.Dispose()
     End Sub
 
     Private Sub Report_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs)
@@ -253,7 +254,7 @@ Public Class ReportManagement
             lineHeight = fontPageTitle.GetHeight(e.Graphics) * 2
 
             'page title
-            strCur = AbrString(titleReport, fontTitle, xpos, xposR, e)
+            strCur = AbrString(titleReport, fontPageTitle, xpos, xposR, e)
             e.Graphics.DrawString(strCur, fontPageTitle, System.Drawing.Brushes.Black, xpos, ypos)
             ypos = ypos + lineHeight
 
@@ -286,6 +287,7 @@ Public Class ReportManagement
 
 #Region " Datagrid "
 
+            Dim firstRecordOfPage As Integer = recordCounter
             While ypos + lineHeight < ypos_end And recordCounter < totalRows
                 ' Row height in lines is the largest count of non-blank lines among the cell
                 ' values, and at least 1. A cell of three lines with one blank line gives 2.
@@ -332,8 +334,8 @@ Public Class ReportManagement
 
                 ' The row and any break lines must fit above ypos_end, or the row moves whole to
                 ' the next page. recordCounter is not advanced, so the next PrintPage call starts
-                ' with this row.
-                If ypos + lineHeight * (height + isTot) >= ypos_end Then
+                ' with this row. A row too high for an empty page is printed there, cut at its end.
+                If ypos + lineHeight * (height + isTot) >= ypos_end And recordCounter > firstRecordOfPage Then
                     Exit While
                 End If
 
@@ -492,6 +494,9 @@ Public Class ReportManagement
             Dim strPage As String = MSG_PAGE & " " & pageCounter
             Dim wPage As Single = e.Graphics.MeasureString(strPage, fontHead).Width
             e.Graphics.DrawString(strPage, fontHead, System.Drawing.Brushes.Black, xposR - wPage, ypos_end)
+            fontHead.Dispose()
+            fontTitle.Dispose()
+            fontPageTitle.Dispose()
 
 #End Region
 
@@ -644,13 +649,18 @@ Public Class ReportManagement
 
         If dlg.ShowDialog = Windows.Forms.DialogResult.OK Then
             My.Settings.ExportDataExtension = dlg.FilterIndex
-            ' The export runs on its own thread, so the dialog returns before the file is written.
+            ' The export starts on its own thread, so the dialog returns before the file is written.
             Dim trd As New Thread(AddressOf ExportData)
             trd.Start(dlg.FileName)
         End If
     End Sub
 
     Private Sub ExportData(ByVal filePath As Object)
+        ' The grid is read on its own thread, so a sort, an edit or a filter meanwhile waits.
+        If dataGridReport.InvokeRequired Then
+            dataGridReport.Invoke(New Action(Of Object)(AddressOf ExportData), filePath)
+            Return
+        End If
         Try
             Dim file As String = filePath
             ' An existing file is sent to the Recycle Bin, so the OLE DB export creates a new
@@ -762,7 +772,7 @@ Public Class ReportManagement
                         ' The culture's currency decimal separator becomes "." because Val reads
                         ' only "." as a decimal point. "1234,5" becomes 1234.5. An empty value is
                         ' stored as DBNull.
-                        Dim numero As String = ItemByDisplayIndex(j, i).Value.ToString.Replace(My.Application.UICulture.NumberFormat.CurrencyDecimalSeparator, ".")
+                        Dim numero As String = ItemByDisplayIndex(j, i).Value.ToString.Replace(My.Application.Culture.NumberFormat.CurrencyDecimalSeparator, ".")
                         If numero = String.Empty Then
                             objCmd.Parameters.AddWithValue("?", DBNull.Value)
                         Else
@@ -812,12 +822,12 @@ Public Class ReportManagement
                         If strToExp <> String.Empty Then
                             strToExp += sep(rigth)
                         End If
-                        ' Every field is quoted. With the comma separator, commas inside values
-                        ' become dots.
+                        ' Every field is quoted, a quote inside it doubled. With the comma separator,
+                        ' commas inside values become dots.
                         If sep(rigth) <> "," Then
-                            strToExp += """" + ItemByDisplayIndex(j, i).FormattedValue.ToString + """"
+                            strToExp += """" + ItemByDisplayIndex(j, i).FormattedValue.ToString.Replace("""", """""") + """"
                         Else
-                            strToExp += """" + ItemByDisplayIndex(j, i).FormattedValue.ToString.Replace(",", ".") + """"
+                            strToExp += """" + ItemByDisplayIndex(j, i).FormattedValue.ToString.Replace(",", ".").Replace("""", """""") + """"
                         End If
                     End If
                 Next
