@@ -54,12 +54,13 @@ Public Class FormScreenshots
         ' Definisci il nome della stampa
         pd.DocumentName = CleanText(LblImageTitle.Text)
 
-        ' Print errors are only logged, so the caller never sees them.
+        ' Print errors are logged and shown.
         Try
             ' Invia il comando di stampa
             pd.Print()
         Catch ex As Exception
             GlobalFunctions.WriteLog(ex)
+            MsgBox(ex.Message)
         End Try
 
         pSettings.Dispose()
@@ -81,6 +82,8 @@ Public Class FormScreenshots
         ' within the margins.
         Dim printImage As Image = ScaleImage(Snapshot, New Size(e.MarginBounds.Width, e.MarginBounds.Height - imageY), True)
         e.Graphics.DrawImage(printImage, e.MarginBounds.Left, e.MarginBounds.Top + imageY)
+        printImage.Dispose()
+        titleFont.Dispose()
 
     End Sub
 

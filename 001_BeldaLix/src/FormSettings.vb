@@ -270,6 +270,7 @@ Public Class FormSettings
     Private Sub BtnPageSettings_Click(sender As System.Object, e As System.EventArgs) Handles BtnPageSettings.Click
         Dim fps As New FormPageSettings
         fps.ShowDialog()
+        fps.Dispose()
     End Sub
 
     Private Sub BtnDatabaseSettings_Click(sender As System.Object, e As System.EventArgs) Handles BtnDatabaseSettings.Click
@@ -327,6 +328,7 @@ Public Class FormSettings
                 dbParametersChanged = True
             End If
         End If
+        frm.Dispose()
 
     End Sub
 

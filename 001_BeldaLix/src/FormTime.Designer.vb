@@ -128,7 +128,7 @@ Partial Class FormTime
         Me.DateTime.CalendarTitleForeColor = System.Drawing.SystemColors.ControlDarkDark
         Me.DateTime.CustomFormat = "HH:mm"
         Me.DateTime.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.DateTime.Format = System.Windows.Forms.DateTimePickerFormat.Time
+        Me.DateTime.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DateTime.Location = New System.Drawing.Point(5, 5)
         Me.DateTime.Margin = New System.Windows.Forms.Padding(5, 3, 1, 3)
         Me.DateTime.Name = "DateTime"

@@ -183,6 +183,7 @@ Public Class FormTransaction
         ' Only the date is replaced; the time of day is kept.
         Dim newDateTime As DateTime = New DateTime(frm.Calendar.SelectionStart.Year, frm.Calendar.SelectionStart.Month, frm.Calendar.SelectionStart.Day, myDateTime.Hour, myDateTime.Minute, myDateTime.Second)
         myDateTime = newDateTime
+        frm.Dispose()
 
         LblDate.Text = myDateTime.ToLongDateString()
 
