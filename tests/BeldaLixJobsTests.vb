@@ -276,7 +276,7 @@ Public Class BeldaLixJobsTests
                                 dbForm.CmbServer.Text = "127.0.0.1," & other.Port
                                 dbForm.TxbDatabase.Text = "IXDEZO_DB"
                                 dbForm.TxbUser.Text = "sa"
-                                dbForm.TxbPassword.Text = "sa"
+                                dbForm.TxbPassword.Text = "Pw-7531"
                                 dbForm.BtnOk.PerformClick()
                             End Sub, Function(f) Not f.LblWait.Visible)
                         form.BtnDatabaseSettings.PerformClick()
@@ -288,6 +288,10 @@ Public Class BeldaLixJobsTests
                 Assert.True(restart)
                 Dim codes = main.DataSetMain.Transactions.Cast(Of DataSetMain.TransactionsRow)().Select(Function(r) r.Code_1).ToList()
                 Assert.Equal({"SHARED"}, codes)
+                ' The password is not written as it is, and is read back as typed.
+                Assert.DoesNotContain("Pw-7531", IO.File.ReadAllText(IO.Path.Combine(BeldaLix.My.MyProject.Application.Info.DirectoryPath, "GlobalSettings.config")))
+                BeldaLix.My.GlobalSettings.Load()
+                Assert.Equal("Pw-7531", BeldaLix.My.GlobalSettings.RemoteDatabasePassword)
             Finally
                 main.Close()
                 BeldaLix.My.GlobalSettings.Reset()

@@ -114,6 +114,8 @@ Public Class GlobalSettingsManager
                         dt.Rows.RemoveAt(dt.Rows.Count - 1)
                     End While
                 End If
+                RemoteDatabasePassword = Unprotect(RemoteDatabasePassword)
+                InportDatabasePassword = Unprotect(InportDatabasePassword)
             End If
         End If
     End Sub
@@ -156,9 +158,28 @@ Public Class GlobalSettingsManager
             End Try
         Next
 
+        ' The passwords are stored protected for this machine, so that Load reads them back.
+        ds.Tables("Settings").Rows(0)("RemoteDatabasePassword") = Protect(RemoteDatabasePassword)
+        ds.Tables("ClientSettings").Rows(0)("InportDatabasePassword") = Protect(InportDatabasePassword)
+
         ' WriteSchema stores the column types so that Load can restore them.
         ds.WriteXml(File, XmlWriteMode.WriteSchema)
     End Sub
+
+    Private Shared Function Protect(ByVal text As String) As String
+        Return Convert.ToBase64String(ProtectedData.Protect(System.Text.Encoding.UTF8.GetBytes(text), Nothing, DataProtectionScope.LocalMachine))
+    End Function
+
+    ''' <summary>
+    ''' A password that was saved before it was protected is read as it is.
+    ''' </summary>
+    Private Shared Function Unprotect(ByVal text As String) As String
+        Try
+            Return System.Text.Encoding.UTF8.GetString(ProtectedData.Unprotect(Convert.FromBase64String(text), Nothing, DataProtectionScope.LocalMachine))
+        Catch
+            Return text
+        End Try
+    End Function
 
     ''' <summary>
     ''' Sets fields directly and does not save; call Save to persist. Alias defaults go through tr,
