@@ -823,6 +823,7 @@ Public Class FormInport
             'inizializzo le componenti del Form
             Me.InitializeComponents()
         End If
+        settingsForm.Dispose()
 
     End Sub
 

@@ -183,7 +183,7 @@ Public Class FormMain
         ' The form glides in from the button and, on OK, out towards the list.
         frm.Location = button.PointToScreen(Point.Empty)
         frm.ClosePosition = Me.DgvTransactions.PointToScreen(Point.Empty)
-        If frm.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Return False
+        If frm.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then frm.Dispose() : Return False
 
         row.DateTime = frm.TransactionDateTime
         row.Progressive = frm.NumProgressive.Value
@@ -203,6 +203,7 @@ Public Class FormMain
         row("Length") = GetNumber(frm.NumLength, row("Length"))
         row("Width") = GetNumber(frm.NumWidth, row("Width"))
         row("Height") = GetNumber(frm.NumHeight, row("Height"))
+        frm.Dispose()
         Return True
     End Function
 
@@ -313,6 +314,7 @@ Public Class FormMain
         End If
         Me.BtnCamera.Visible = My.Settings.EnableSnapshots
         Me.LoadTransactions()
+        frm.Dispose()
     End Sub
 
     ''' <summary>

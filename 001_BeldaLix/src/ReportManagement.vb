@@ -111,6 +111,7 @@ Public Class ReportManagement
         ps.PaperName = pgs.KindList(index)
         pd.DefaultPageSettings.PaperSize = ps
         pd.DefaultPageSettings.Margins = pgs.Margins
+        pgs.Dispose()
 
         pd.DocumentName = CleanText(titleReport)
 
@@ -148,6 +149,7 @@ Public Class ReportManagement
         ps.PaperName = pgs.KindList(index)
         pd.DefaultPageSettings.PaperSize = ps
         pd.DefaultPageSettings.Margins = pgs.Margins
+        pgs.Dispose()
 
         pd.DocumentName = CleanText(titleReport)
 
@@ -653,6 +655,7 @@ Public Class ReportManagement
             Dim trd As New Thread(AddressOf ExportData)
             trd.Start(dlg.FileName)
         End If
+        dlg.Dispose()
     End Sub
 
     Private Sub ExportData(ByVal filePath As Object)
@@ -809,6 +812,7 @@ Public Class ReportManagement
             rigth = sepFrm.CmbSeparator.SelectedIndex
             My.Settings.CSVFieldSeparator = rigth
         End If
+        sepFrm.Dispose()
         Using sw As New StreamWriter(file)
 
             ' Only data rows are written, with no header line.
