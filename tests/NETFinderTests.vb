@@ -196,7 +196,13 @@ Public Class NETFinderTests
         form.Close()
         Dim label As String = vbCrLf & "N" & vbCrLf & "A36,5,0,2,1,1,N,""Model: IXDEZO-USR""" & vbCrLf & "X28,28,1,326,77" & vbCrLf &
             "X34,34,2,320,71" & vbCrLf & "A46,46,0,2,1,1,N,""MAC: D8:B0:4C:00:00:02""" & vbCrLf & "P1" & vbCrLf
-        Assert.Equal({label, label}, Directory.GetFiles(Spool, "PDF-*.prn").Select(Function(job) File.ReadAllText(job)))
+        ' DirectPrinter also sends a label file that another reader holds open.
+        Dim labelFile As String = Path.Combine(Work, "label.epl")
+        File.WriteAllText(labelFile, label)
+        Using reader As FileStream = File.OpenRead(labelFile)
+            Assert.True(DirectPrinter.SendFileToPrinter("PDF", labelFile))
+        End Using
+        Assert.Equal({label, label, label}, Directory.GetFiles(Spool, "PDF-*.prn").OrderBy(Function(job) job).Select(Function(job) File.ReadAllText(job)))
     End Sub
 
     <Fact>

@@ -180,7 +180,7 @@ Public Class DirectPrinter
             Dim fn As String = Path.GetFileNameWithoutExtension(fi.Name)    'Rimuovo l'estenzione dal nome file
 
             'Apro un File Stream e binary reader per leggere i dati
-            Dim fs As New FileStream(filePath, FileMode.Open)
+            Dim fs As New FileStream(filePath, FileMode.Open, FileAccess.Read)
             Dim br As New BinaryReader(fs)
             Dim bytes As Byte() = New Byte(fs.Length) {}
             'Leggo il file
