@@ -196,13 +196,15 @@ Public Class NETFinderTests
         form.Close()
         Dim label As String = vbCrLf & "N" & vbCrLf & "A36,5,0,2,1,1,N,""Model: IXDEZO-USR""" & vbCrLf & "X28,28,1,326,77" & vbCrLf &
             "X34,34,2,320,71" & vbCrLf & "A46,46,0,2,1,1,N,""MAC: D8:B0:4C:00:00:02""" & vbCrLf & "P1" & vbCrLf
-        ' DirectPrinter also sends a label file that another reader holds open.
+        ' DirectPrinter also sends a label file that another reader holds open, and a label text whose
+        ' è takes two bytes in the ANSI code page (UTF-8 under Mono in a UTF-8 locale, as LANG=C.UTF-8).
         Dim labelFile As String = Path.Combine(Work, "label.epl")
         File.WriteAllText(labelFile, label)
         Using reader As FileStream = File.OpenRead(labelFile)
             Assert.True(DirectPrinter.SendFileToPrinter("PDF", labelFile))
         End Using
-        Assert.Equal({label, label, label}, Directory.GetFiles(Spool, "PDF-*.prn").OrderBy(Function(job) job).Select(Function(job) File.ReadAllText(job)))
+        Assert.True(DirectPrinter.SendStringToPrinter("PDF", label.Replace("USR", "USR è")))
+        Assert.Equal({label, label, label, label.Replace("USR", "USR è")}, Directory.GetFiles(Spool, "PDF-*.prn").OrderBy(Function(job) job).Select(Function(job) File.ReadAllText(job)))
     End Sub
 
     <Fact>

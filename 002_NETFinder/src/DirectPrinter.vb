@@ -217,12 +217,12 @@ Public Class DirectPrinter
     Public Shared Function SendStringToPrinter(ByVal printerName As String, ByVal strToPrint As String, Optional ByVal documentName As String = "Document") As Boolean
         Dim bSuccess As Boolean = False    'Operation result
         Dim pBytes As IntPtr    'Pointer to string
-        Dim dwCount As Int32    'Character count
+        Dim dwCount As Int32    'Byte count
 
         'Preparo i dati della stringa da inviare.
-        dwCount = strToPrint.Length
+        dwCount = System.Text.Encoding.Default.GetByteCount(strToPrint)
         ' The string is converted to the system ANSI code page, and characters it cannot represent
-        ' are replaced.
+        ' are replaced; dwCount counts its bytes there, as a character may take two.
         pBytes = Marshal.StringToCoTaskMemAnsi(strToPrint)
 
         'Send the data.
