@@ -244,6 +244,7 @@ Public Class DeviceFinder
     Private Sub QueryANetworkAddress(ByVal my_address As IPAddress, ByVal remote_address As IPAddress, ByVal model_interface As Integer)
 
         Dim message_to_send(0) As Byte
+        Dim udpClient As UdpClient = Nothing
 
         'Imposto il messaggio broadcast
         Select Case model_interface
@@ -262,7 +263,7 @@ Public Class DeviceFinder
         Try
 
             'inizializzo connessione UDP 
-            Dim udpClient As New UdpClient()
+            udpClient = New UdpClient()
 
             'Abilito la connessione broadcast
             udpClient.EnableBroadcast = True
@@ -417,6 +418,8 @@ Public Class DeviceFinder
             Loop While BroadcastWorker.CancellationPending = False
         Catch ex As Exception
             'Errore o timeout rilevato, esco
+        Finally
+            If udpClient IsNot Nothing Then udpClient.Close()
         End Try
 
     End Sub
