@@ -131,13 +131,15 @@ Public Class FormMain
             ' Check/set chosen printer
             Dim installedPrinter As String = String.Empty
             ' The saved printer may no longer be installed. In that case installedPrinter stays
-            ' empty and the printer dialog is shown before printing.
+            ' empty, the stale name is dropped and the printer dialog is shown before printing, so a
+            ' cancelled dialog prints nothing.
             For Each installedPrinterName As String In System.Drawing.Printing.PrinterSettings.InstalledPrinters
                 If installedPrinterName = printer Then
                     installedPrinter = installedPrinterName
                 End If
             Next
             If installedPrinter = String.Empty Then
+                printer = String.Empty
                 PrinterSettings()
             End If
             ' Print if button is pressed and a printer is selected
