@@ -155,6 +155,40 @@ Public Class LorroZoTests
         Directory.Delete(folder, True)
     End Sub
 
+    <Fact>
+    Public Sub TwoRecordsUploadedToTheSameFile_OneUploadAtATime_TheSecondHoldsBoth()
+        Dim port As Integer = TestSupport.FreePort()
+        LorroZo.My.GlobalSettings.ExportToFile = True
+        LorroZo.My.GlobalSettings.ExportDirectory = "http://127.0.0.1:" & port
+        LorroZo.ExportToFile.LoadExportSettings()
+        Dim table As New LorroZo.DataSetMain.TransactionsDataTable
+        table.Rows.Add()("Code_1") = "FIRST"
+        table.Rows.Add()("Code_1") = "SECOND"
+        Using listener As New HttpListener()
+            listener.Prefixes.Add("http://127.0.0.1:" & port & "/")
+            listener.Start()
+            Try
+                LorroZo.ExportToFile.WriteToFile(table.DefaultView(0))
+                Dim first = listener.GetContextAsync()
+                Assert.True(first.Wait(20000), "timed out")
+                ' The second record comes while the first upload waits for its answer.
+                LorroZo.ExportToFile.WriteToFile(table.DefaultView(1))
+                Dim second = listener.GetContextAsync()
+                Assert.False(second.Wait(1000), "the file was uploaded twice at once")
+                first.Result.Response.Close()
+                Assert.True(second.Wait(20000), "the second record was not uploaded")
+                Using reader As New StreamReader(second.Result.Request.InputStream)
+                    Assert.Matches("FIRST[^\n]*\n[^\n]*SECOND", reader.ReadToEnd())
+                End Using
+                second.Result.Response.Close()
+            Finally
+                LorroZo.My.GlobalSettings.ExportToFile = False
+                LorroZo.ExportToFile.LoadExportSettings()
+                Directory.Delete(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Uploaded Files"), True)
+            End Try
+        End Using
+    End Sub
+
     ''' <summary>OnStart and OnStop as the service manager calls them.</summary>
     Private Shared Sub Run(service As LorroZo.BraletixService, name As String, Optional args As Object() = Nothing)
         service.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(service, args)

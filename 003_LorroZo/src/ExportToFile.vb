@@ -18,6 +18,8 @@ Module ExportToFile
     Private exportDelimiter As Integer
     Private exportOverwrite As Boolean
     Private exportSeparator As Integer
+    ''' <summary>Held while a record is written, and uploaded, so two threads never use one file at once.</summary>
+    Private exportLock As New Object
 
     Public Sub LoadExportSettings()
         exportEnabled = My.GlobalSettings.ExportToFile
@@ -130,7 +132,9 @@ Module ExportToFile
                     If Not dir.EndsWith("\") Then dir += "\"
                     ' Append when overwrite is off. When overwrite is on, each record replaces the
                     ' file, which then holds only the last line.
-                    My.Computer.FileSystem.WriteAllText(dir + CleanText(fileName) + arrayExtension(exportExtension), recordString, Not exportOverwrite)
+                    SyncLock exportLock
+                        My.Computer.FileSystem.WriteAllText(dir + CleanText(fileName) + arrayExtension(exportExtension), recordString, Not exportOverwrite)
+                    End SyncLock
                 End If
             Catch ex As Exception
                 WriteLog(ex)
@@ -193,9 +197,12 @@ Module ExportToFile
                 Dim tempPath As String = My.Application.Info.DirectoryPath + "\Uploaded Files"
                 If Not My.Computer.FileSystem.DirectoryExists(tempPath) Then My.Computer.FileSystem.CreateDirectory(tempPath)
                 ' The local copy accumulates lines like a local export, and the whole file is
-                ' uploaded each time with a 10-second timeout and no UI.
-                My.Computer.FileSystem.WriteAllText(tempPath + "\" + fileExport, fileString, Not exportOverwrite)
-                My.Computer.Network.UploadFile(tempPath + "\" + fileExport, serverPath + fileExport, userName, userPassword, False, 10000)
+                ' uploaded each time with a 10-second timeout and no UI. A second record waits until
+                ' the first one's upload has ended.
+                SyncLock exportLock
+                    My.Computer.FileSystem.WriteAllText(tempPath + "\" + fileExport, fileString, Not exportOverwrite)
+                    My.Computer.Network.UploadFile(tempPath + "\" + fileExport, serverPath + fileExport, userName, userPassword, False, 10000)
+                End SyncLock
             End If
         Catch ex As Exception
             WriteLog(ex)
