@@ -156,6 +156,22 @@ Public Class LorroZoTests
     End Sub
 
     <Fact>
+    Public Sub DeviceLink_LostWhileConnected_HasItsSocketClosed()
+        Dim network As New LorroZo.NetworkConnection
+        Dim client As Sockets.TcpClient
+        Using device As New DeviceStandIn("127.0.0.25")
+            network.Connect("127.0.0.25")
+            Assert.True(WaitUntil(Function() network.Status = 2), "timed out")
+            client = CType(GetType(LorroZo.NetworkConnection).GetField("tcpServer", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(network), Sockets.TcpClient)
+        End Using
+        ' The device is gone: a command finds the link lost, and the reader ends and closes the socket.
+        Assert.True(WaitUntil(Function()
+                                  If network.Status = 2 Then network.Write("M")
+                                  Return client.Client Is Nothing
+                              End Function, 15), "socket left open")
+    End Sub
+
+    <Fact>
     Public Sub TwoRecordsUploadedToTheSameFile_OneUploadAtATime_TheSecondHoldsBoth()
         Dim port As Integer = TestSupport.FreePort()
         LorroZo.My.GlobalSettings.ExportToFile = True

@@ -85,10 +85,10 @@ Public Class NetworkConnection
     Public Sub Disconnect()
         send_buffer = String.Empty
 
-        ' Status is set and reported before Abort, because the aborted thread may be the one that
-        ' called this.
+        ' Status is set and reported before Abort. The reader thread, which calls this when its loop
+        ' ends, is not aborted, so it goes on to close the client, connected or not.
         Try
-            If readThread IsNot Nothing AndAlso readThread.IsAlive Then
+            If readThread IsNot Nothing AndAlso readThread.IsAlive AndAlso readThread IsNot Thread.CurrentThread Then
                 connection_status = DISCONNECTED
                 RaiseEvent ConnectionChange(str_address, connection_status)
                 readThread.Abort()
@@ -97,11 +97,11 @@ Public Class NetworkConnection
                 RaiseEvent ConnectionChange(str_address, connection_status)
             End If
 
-            If tcpServer IsNot Nothing AndAlso tcpServer.Client IsNot Nothing AndAlso tcpServer.Connected Then
+            If tcpServer IsNot Nothing AndAlso tcpServer.Client IsNot Nothing Then
                 tcpServer.Close()
             End If
 
-            If udpServer IsNot Nothing AndAlso udpServer.Client IsNot Nothing AndAlso udpServer.Client.Connected Then
+            If udpServer IsNot Nothing AndAlso udpServer.Client IsNot Nothing Then
                 udpServer.Close()
             End If
         Catch ex As Exception
