@@ -156,6 +156,23 @@ Public Class LorroZoTests
     End Sub
 
     <Fact>
+    Public Sub DeviceLink_TwoWritesWhileAReplyIsHandled_BothReachTheDevice()
+        Dim network As New LorroZo.NetworkConnection
+        AddHandler network.DataReceived, Sub(source, data) Thread.Sleep(1000)
+        Using device As New DeviceStandIn("127.0.0.25")
+            network.Connect("127.0.0.25")
+            Assert.True(WaitUntil(Function() network.Status = 2), "timed out")
+            ' The reply keeps the reader busy, as storing a weighing does, while two commands are written.
+            network.Write("M")
+            Thread.Sleep(500)
+            network.Write("FIRST")
+            network.Write("SECOND")
+            Assert.True(device.WaitFor("MESSAGE FIRST") AndAlso device.WaitFor("MESSAGE SECOND"), "a command was lost")
+            network.Disconnect()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DeviceLink_LostWhileConnected_HasItsSocketClosed()
         Dim network As New LorroZo.NetworkConnection
         Dim client As Sockets.TcpClient

@@ -111,7 +111,8 @@ Public Class NetworkConnection
     End Sub
 
     ''' <summary>
-    ''' Returns at once. The command is sent later by the reader thread, after SendDelay.
+    ''' Returns at once. The command is sent later by the reader thread, after SendDelay and after
+    ''' any command written before it.
     ''' </summary>
     Public Sub Write(command As String)
         Dim sendThread As New Thread(AddressOf SendData)
@@ -287,7 +288,11 @@ Public Class NetworkConnection
             RaiseEvent ErrorMessage(str_address, Translate("Porta chiusa. Impossibile trasmettere sulla porta..."))
         Else
             Thread.Sleep(response_delay)
-            send_buffer = CStr(str)
+            ' A command that the reader has not taken yet is not overwritten: this one waits for it,
+            ' unless the link drops meanwhile.
+            Do Until connection_status <> CONNECTED OrElse Interlocked.CompareExchange(Of String)(send_buffer, CStr(str), String.Empty) Is String.Empty
+                Thread.Sleep(1)
+            Loop
         End If
     End Sub
 
@@ -307,12 +312,11 @@ Public Class NetworkConnection
 
         Do
             Thread.Sleep(1)
-            ' send_buffer is cleared once it has been read, so each command goes out once.
-            Dim send_data As Byte() = Encoding.Default.GetBytes(send_buffer)
+            ' send_buffer is read and cleared in one step, so each command goes out once and one
+            ' stored meanwhile waits for the next pass.
+            Dim send_data As Byte() = Encoding.Default.GetBytes(Interlocked.Exchange(Of String)(send_buffer, String.Empty))
 
             If send_data.Length > 0 Then
-                send_buffer = String.Empty
-
                 Try
                     If connection_mode = TCP Then
                         tcpServer.Client.Send(send_data)
