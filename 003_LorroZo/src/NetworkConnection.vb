@@ -63,13 +63,13 @@ Public Class NetworkConnection
 
             ' Errors while closing an earlier client are ignored, so a reconnect can go ahead.
             Try
-                If tcpServer IsNot Nothing AndAlso tcpServer.Client IsNot Nothing AndAlso tcpServer.Connected Then
+                If tcpServer IsNot Nothing AndAlso tcpServer.Client IsNot Nothing Then
                     tcpServer.Close()
                 End If
             Catch : End Try
 
             Try
-                If udpServer IsNot Nothing AndAlso udpServer.Client IsNot Nothing AndAlso udpServer.Client.Connected Then
+                If udpServer IsNot Nothing AndAlso udpServer.Client IsNot Nothing Then
                     udpServer.Close()
                 End If
             Catch : End Try
