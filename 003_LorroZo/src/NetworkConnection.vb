@@ -261,9 +261,14 @@ Public Class NetworkConnection
             ' A host that does not answer ping is never connected, even if the port is open.
             If PingTo(str_address, 5000) Then
                 If connection_mode = TCP Then
-                    ' The field is replaced only after Connect succeeds.
+                    ' The field is replaced only after Connect succeeds; a client that fails is closed.
                     Dim tmp As New TcpClient
-                    tmp.Connect(str_address, int_port)
+                    Try
+                        tmp.Connect(str_address, int_port)
+                    Catch
+                        tmp.Close()
+                        Throw
+                    End Try
                     tcpServer = tmp
                 ElseIf connection_mode = UDP Then
                     Dim tmp As New UdpClient
