@@ -247,9 +247,9 @@ Public Module WebService
 
         ' Exact-case compare; a GET cannot carry a body stream.
         If Me.Configuration.method <> "GET" Then
-          Dim stream As System.IO.Stream = request.GetRequestStream()
-          stream.Write(PostRequest, 0, PostRequest.Length)
-          stream.Close()
+          Using stream As System.IO.Stream = request.GetRequestStream()
+            stream.Write(PostRequest, 0, PostRequest.Length)
+          End Using
         End If
 
         ' A non-success status throws here, and the Catch clears the values.
