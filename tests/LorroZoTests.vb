@@ -155,6 +155,73 @@ Public Class LorroZoTests
         Directory.Delete(folder, True)
     End Sub
 
+    <Fact>
+    Public Sub DeviceLink_TwoWritesWhileAReplyIsHandled_BothReachTheDevice()
+        Dim network As New LorroZo.NetworkConnection
+        AddHandler network.DataReceived, Sub(source, data) Thread.Sleep(1000)
+        Using device As New DeviceStandIn("127.0.0.25")
+            network.Connect("127.0.0.25")
+            Assert.True(WaitUntil(Function() network.Status = 2), "timed out")
+            ' The reply keeps the reader busy, as storing a weighing does, while two commands are written.
+            network.Write("M")
+            Thread.Sleep(500)
+            network.Write("FIRST")
+            network.Write("SECOND")
+            Assert.True(device.WaitFor("MESSAGE FIRST") AndAlso device.WaitFor("MESSAGE SECOND"), "a command was lost")
+            network.Disconnect()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DeviceLink_LostWhileConnected_HasItsSocketClosed()
+        Dim network As New LorroZo.NetworkConnection
+        Dim client As Sockets.TcpClient
+        Using device As New DeviceStandIn("127.0.0.25")
+            network.Connect("127.0.0.25")
+            Assert.True(WaitUntil(Function() network.Status = 2), "timed out")
+            client = CType(GetType(LorroZo.NetworkConnection).GetField("tcpServer", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(network), Sockets.TcpClient)
+        End Using
+        ' The device is gone: a command finds the link lost, and the reader ends and closes the socket.
+        Assert.True(WaitUntil(Function()
+                                  If network.Status = 2 Then network.Write("M")
+                                  Return client.Client Is Nothing
+                              End Function, 15), "socket left open")
+    End Sub
+
+    <Fact>
+    Public Sub TwoRecordsUploadedToTheSameFile_OneUploadAtATime_TheSecondHoldsBoth()
+        Dim port As Integer = TestSupport.FreePort()
+        LorroZo.My.GlobalSettings.ExportToFile = True
+        LorroZo.My.GlobalSettings.ExportDirectory = "http://127.0.0.1:" & port
+        LorroZo.ExportToFile.LoadExportSettings()
+        Dim table As New LorroZo.DataSetMain.TransactionsDataTable
+        table.Rows.Add()("Code_1") = "FIRST"
+        table.Rows.Add()("Code_1") = "SECOND"
+        Using listener As New HttpListener()
+            listener.Prefixes.Add("http://127.0.0.1:" & port & "/")
+            listener.Start()
+            Try
+                LorroZo.ExportToFile.WriteToFile(table.DefaultView(0))
+                Dim first = listener.GetContextAsync()
+                Assert.True(first.Wait(20000), "timed out")
+                ' The second record comes while the first upload waits for its answer.
+                LorroZo.ExportToFile.WriteToFile(table.DefaultView(1))
+                Dim second = listener.GetContextAsync()
+                Assert.False(second.Wait(1000), "the file was uploaded twice at once")
+                first.Result.Response.Close()
+                Assert.True(second.Wait(20000), "the second record was not uploaded")
+                Using reader As New StreamReader(second.Result.Request.InputStream)
+                    Assert.Matches("FIRST[^\n]*\n[^\n]*SECOND", reader.ReadToEnd())
+                End Using
+                second.Result.Response.Close()
+            Finally
+                LorroZo.My.GlobalSettings.ExportToFile = False
+                LorroZo.ExportToFile.LoadExportSettings()
+                Directory.Delete(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Uploaded Files"), True)
+            End Try
+        End Using
+    End Sub
+
     ''' <summary>OnStart and OnStop as the service manager calls them.</summary>
     Private Shared Sub Run(service As LorroZo.BraletixService, name As String, Optional args As Object() = Nothing)
         service.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(service, args)

@@ -63,13 +63,13 @@ Public Class NetworkConnection
 
             ' Errors while closing an earlier client are ignored, so a reconnect can go ahead.
             Try
-                If tcpServer IsNot Nothing AndAlso tcpServer.Client IsNot Nothing AndAlso tcpServer.Connected Then
+                If tcpServer IsNot Nothing AndAlso tcpServer.Client IsNot Nothing Then
                     tcpServer.Close()
                 End If
             Catch : End Try
 
             Try
-                If udpServer IsNot Nothing AndAlso udpServer.Client IsNot Nothing AndAlso udpServer.Client.Connected Then
+                If udpServer IsNot Nothing AndAlso udpServer.Client IsNot Nothing Then
                     udpServer.Close()
                 End If
             Catch : End Try
@@ -85,10 +85,10 @@ Public Class NetworkConnection
     Public Sub Disconnect()
         send_buffer = String.Empty
 
-        ' Status is set and reported before Abort, because the aborted thread may be the one that
-        ' called this.
+        ' Status is set and reported before Abort. The reader thread, which calls this when its loop
+        ' ends, is not aborted, so it goes on to close the client, connected or not.
         Try
-            If readThread IsNot Nothing AndAlso readThread.IsAlive Then
+            If readThread IsNot Nothing AndAlso readThread.IsAlive AndAlso readThread IsNot Thread.CurrentThread Then
                 connection_status = DISCONNECTED
                 RaiseEvent ConnectionChange(str_address, connection_status)
                 readThread.Abort()
@@ -97,11 +97,11 @@ Public Class NetworkConnection
                 RaiseEvent ConnectionChange(str_address, connection_status)
             End If
 
-            If tcpServer IsNot Nothing AndAlso tcpServer.Client IsNot Nothing AndAlso tcpServer.Connected Then
+            If tcpServer IsNot Nothing AndAlso tcpServer.Client IsNot Nothing Then
                 tcpServer.Close()
             End If
 
-            If udpServer IsNot Nothing AndAlso udpServer.Client IsNot Nothing AndAlso udpServer.Client.Connected Then
+            If udpServer IsNot Nothing AndAlso udpServer.Client IsNot Nothing Then
                 udpServer.Close()
             End If
         Catch ex As Exception
@@ -111,7 +111,8 @@ Public Class NetworkConnection
     End Sub
 
     ''' <summary>
-    ''' Returns at once. The command is sent later by the reader thread, after SendDelay.
+    ''' Returns at once. The command is sent later by the reader thread, after SendDelay and after
+    ''' any command written before it.
     ''' </summary>
     Public Sub Write(command As String)
         Dim sendThread As New Thread(AddressOf SendData)
@@ -260,9 +261,14 @@ Public Class NetworkConnection
             ' A host that does not answer ping is never connected, even if the port is open.
             If PingTo(str_address, 5000) Then
                 If connection_mode = TCP Then
-                    ' The field is replaced only after Connect succeeds.
+                    ' The field is replaced only after Connect succeeds; a client that fails is closed.
                     Dim tmp As New TcpClient
-                    tmp.Connect(str_address, int_port)
+                    Try
+                        tmp.Connect(str_address, int_port)
+                    Catch
+                        tmp.Close()
+                        Throw
+                    End Try
                     tcpServer = tmp
                 ElseIf connection_mode = UDP Then
                     Dim tmp As New UdpClient
@@ -287,7 +293,11 @@ Public Class NetworkConnection
             RaiseEvent ErrorMessage(str_address, Translate("Porta chiusa. Impossibile trasmettere sulla porta..."))
         Else
             Thread.Sleep(response_delay)
-            send_buffer = CStr(str)
+            ' A command that the reader has not taken yet is not overwritten: this one waits for it,
+            ' unless the link drops meanwhile.
+            Do Until connection_status <> CONNECTED OrElse Interlocked.CompareExchange(Of String)(send_buffer, CStr(str), String.Empty) Is String.Empty
+                Thread.Sleep(1)
+            Loop
         End If
     End Sub
 
@@ -307,12 +317,11 @@ Public Class NetworkConnection
 
         Do
             Thread.Sleep(1)
-            ' send_buffer is cleared once it has been read, so each command goes out once.
-            Dim send_data As Byte() = Encoding.Default.GetBytes(send_buffer)
+            ' send_buffer is read and cleared in one step, so each command goes out once and one
+            ' stored meanwhile waits for the next pass.
+            Dim send_data As Byte() = Encoding.Default.GetBytes(Interlocked.Exchange(Of String)(send_buffer, String.Empty))
 
             If send_data.Length > 0 Then
-                send_buffer = String.Empty
-
                 Try
                     If connection_mode = TCP Then
                         tcpServer.Client.Send(send_data)
