@@ -659,7 +659,7 @@ Public Class ReportManagement
     End Sub
 
     Private Sub ExportData(ByVal filePath As Object)
-        ' The grid is read on its own thread, so a sort, an edit or a filter meanwhile waits.
+        ' The grid is read on the grid's own (UI) thread, so a sort, an edit or a filter meanwhile waits.
         If dataGridReport.InvokeRequired Then
             dataGridReport.Invoke(New Action(Of Object)(AddressOf ExportData), filePath)
             Return
