@@ -528,11 +528,4 @@ Partial Public Class DataSetMain
         End Function
     End Class
     
-    Partial Public Class DevicesRow
-        Inherits Global.System.Data.DataRow
-        
-        Private tableDevices As DevicesDataTable
-        
-    End Class
-    
 End Class

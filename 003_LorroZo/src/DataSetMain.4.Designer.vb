@@ -7,6 +7,8 @@ Partial Public Class DataSetMain
     Partial Public Class DevicesRow
         Inherits Global.System.Data.DataRow
 
+        Private tableDevices As DevicesDataTable
+
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")> _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
