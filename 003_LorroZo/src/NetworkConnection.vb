@@ -380,18 +380,18 @@ Public Class NetworkConnection
             ' as one byte. Poll returning True counts as a lost link.
             If Now > intime.AddSeconds(10) Then
                 If PingTo(str_address, 1000) Then
-                    Dim connect As Boolean
+                    Dim linkLost As Boolean
 
                     Try
                         If connection_mode = TCP Then
                             tcpServer.Client.Send({CByte(AscW(endChar))})
-                            connect = tcpServer.Client.Poll(10, SelectMode.SelectRead)
+                            linkLost = tcpServer.Client.Poll(10, SelectMode.SelectRead)
                         Else
                             udpServer.Client.Send({CByte(AscW(endChar))})
-                            connect = udpServer.Client.Poll(10, SelectMode.SelectRead)
+                            linkLost = udpServer.Client.Poll(10, SelectMode.SelectRead)
                         End If
 
-                        If connect Then
+                        If linkLost Then
                             RaiseEvent ErrorMessage(str_address, Translate("Connessione interrotta! Impossibile trovare l'indirizzo specificato..."))
                             Exit Do
                         Else
