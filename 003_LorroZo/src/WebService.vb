@@ -274,12 +274,12 @@ Public Module WebService
       WEBSERVICE_DEBUG("WEB_RESPONSE_", Connections.IndexOf(dev) + 1, "RESPONSE", response.Replace(vbCrLf, "\r\n"), True)
 
       If Me.Configuration.response IsNot Nothing Then
-        Dim pattern As Match = Regex.Match(response, Me.Configuration.response)
+        Dim responseMatch As Match = Regex.Match(response, Me.Configuration.response)
 
-        If pattern.Success = True Then
+        If responseMatch.Success = True Then
           For j As Integer = 1 To Me.num_values
-            If pattern.Groups("var" & j).Index >= 0 Then
-              dev.values(j - 1) = pattern.Groups("var" & j).Value
+            If responseMatch.Groups("var" & j).Index >= 0 Then
+              dev.values(j - 1) = responseMatch.Groups("var" & j).Value
 
               WEBSERVICE_DEBUG("WEB_RESPONSE_", Connections.IndexOf(dev) + 1, "RESULT " & j, dev.values(j - 1), True)
             Else
