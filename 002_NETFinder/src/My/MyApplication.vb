@@ -37,7 +37,6 @@ Namespace My
                 Dim CenturyGothicBoldPath As String = My.Computer.FileSystem.SpecialDirectories.Temp & "\Century Gothic Bold.ttf"
                 My.Computer.FileSystem.WriteAllBytes(CenturyGothicBoldPath, CenturyGothicBold, False)
 
-                Dim tfni As New TrueTypeFontInstaller
                 tfi.InstallFont("Century Gothic", CenturyGothicNormalPath)
                 tfi.InstallFont("Century Gothic", CenturyGothicBoldPath)
 
