@@ -301,8 +301,6 @@ Public Class FormMain
                     gateways = nic.GetIPProperties().GatewayAddresses
                     ' Get the unicast addresses
                     Dim unicasts As UnicastIPAddressInformationCollection = nic.GetIPProperties().UnicastAddresses
-                    ' Get more information
-                    Dim moreInfo = nic.GetIPProperties()
                     ' Add all unicasts
                     For Each unicast As UnicastIPAddressInformation In unicasts
                         ' Only IPv4 addresses and their subnet masks are listed.
