@@ -66,7 +66,7 @@ Public Class FormMain
 
     ' FORM: mouse control
     Private Sub Form_MouseDown(sender As Object, e As MouseEventArgs) Handles Me.MouseDown, PnlLeft.MouseDown, PnlNetworks.MouseDown, DataGridDevices.MouseDown, DataGridNetworks.MouseDown, LblTitleNetworks.MouseDown, LblNumDevices.MouseDown, LblTitle.MouseDown, LblOpenWebServer.MouseDown, PnlProgressBorder.MouseDown, PnlProgress.MouseDown, PnlIcon.MouseDown
-        Dim c As New Control()
+        Dim c As Control
         c = sender
         ' Negated offset from the form's top-left corner to the pointer, so that MousePosition
         ' plus diffPos gives the new form location. Example: form at (100,100), control at screen
