@@ -46,7 +46,6 @@ Class RoundedButton
             Using pen As Pen = New Pen(Color.FromArgb(31, 62, 78), 0)
                 pen.Alignment = PenAlignment.Inset
                 e.Graphics.SmoothingMode = SmoothingMode.AntiAlias
-                Dim drawcolor As Color = e.Graphics.GetNearestColor(BackColor)
 
                 e.Graphics.DrawPath(pen, path)
             End Using
