@@ -66,7 +66,7 @@ Public Class FormMain
 
     ' FORM: mouse control
     Private Sub Form_MouseDown(sender As Object, e As MouseEventArgs) Handles Me.MouseDown, PnlLeft.MouseDown, PnlNetworks.MouseDown, DataGridDevices.MouseDown, DataGridNetworks.MouseDown, LblTitleNetworks.MouseDown, LblNumDevices.MouseDown, LblTitle.MouseDown, LblOpenWebServer.MouseDown, PnlProgressBorder.MouseDown, PnlProgress.MouseDown, PnlIcon.MouseDown
-        Dim c As New Control()
+        Dim c As Control
         c = sender
         ' Negated offset from the form's top-left corner to the pointer, so that MousePosition
         ' plus diffPos gives the new form location. Example: form at (100,100), control at screen
@@ -198,7 +198,7 @@ Public Class FormMain
             ' character in either one would end the text field early.
             Dim model As String = DataGridDevices(ColumnModel.Index, index).FormattedValue.ToString()
             Dim mac As String = DataGridDevices(ColumnMac.Index, index).FormattedValue.ToString()
-            ' Label in the TSC printer command language
+            ' Label in the EPL printer command language
             Dim print_data As String =
                 vbCrLf &
                 "N" & vbCrLf &
@@ -301,8 +301,6 @@ Public Class FormMain
                     gateways = nic.GetIPProperties().GatewayAddresses
                     ' Get the unicast addresses
                     Dim unicasts As UnicastIPAddressInformationCollection = nic.GetIPProperties().UnicastAddresses
-                    ' Get more information
-                    Dim moreInfo = nic.GetIPProperties()
                     ' Add all unicasts
                     For Each unicast As UnicastIPAddressInformation In unicasts
                         ' Only IPv4 addresses and their subnet masks are listed.
