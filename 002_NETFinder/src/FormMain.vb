@@ -198,7 +198,7 @@ Public Class FormMain
             ' character in either one would end the text field early.
             Dim model As String = DataGridDevices(ColumnModel.Index, index).FormattedValue.ToString()
             Dim mac As String = DataGridDevices(ColumnMac.Index, index).FormattedValue.ToString()
-            ' Label in the EPL printer command language
+            ' Label in the TSC printer command language
             Dim print_data As String =
                 vbCrLf &
                 "N" & vbCrLf &
