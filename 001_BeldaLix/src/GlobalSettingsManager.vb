@@ -208,7 +208,7 @@ Public Class GlobalSettingsManager
         local_SNPSHT_FUN = String.Empty
 
         local_CMD_WEIGHT = "M"
-        local_UMVOL = 1
+        local_UMVOL = UM_VOL.CM
 
         local_AliasCode_1 = tr("Codice 1")
         local_AliasCode_2 = tr("Codice 2")
