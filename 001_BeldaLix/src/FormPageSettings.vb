@@ -123,11 +123,10 @@ Public Class FormPageSettings
     ''' </summary>
     Public Property CustomSize() As Size
         Get
-            ' Slot 7 is PAGE_SIZE_INDEX.CUSTOM.
-            Return pageSizes(7)
+            Return pageSizes(PAGE_SIZE_INDEX.CUSTOM)
         End Get
         Set(ByVal value As Size)
-            pageSizes(7) = value
+            pageSizes(PAGE_SIZE_INDEX.CUSTOM) = value
         End Set
     End Property
 
@@ -149,7 +148,7 @@ Public Class FormPageSettings
         Me.pageMargins.Top = CInt(My.Settings.PrinterMargins(2))
         Me.pageMargins.Bottom = CInt(My.Settings.PrinterMargins(3))
         Me.pageSizeIndex = My.Settings.PrinterSizeIndex
-        Me.pageSizes(7) = My.Settings.PrinterSizeCustom
+        Me.pageSizes(PAGE_SIZE_INDEX.CUSTOM) = My.Settings.PrinterSizeCustom
     End Sub
 
     ''' <summary>
@@ -165,7 +164,7 @@ Public Class FormPageSettings
         ' Mono saves a setting only when it is assigned, not when its collection changes in place.
         My.Settings.PrinterMargins = My.Settings.PrinterMargins
         My.Settings.PrinterSizeIndex = Me.pageSizeIndex
-        My.Settings.PrinterSizeCustom = Me.pageSizes(7)
+        My.Settings.PrinterSizeCustom = Me.pageSizes(PAGE_SIZE_INDEX.CUSTOM)
     End Sub
 
 #End Region
@@ -304,11 +303,11 @@ Public Class FormPageSettings
             Dim Width As Integer = CInt(Math.Round(NumCustomWidth.Value * 3.937, 0))
             Dim Height As Integer = CInt(Math.Round(NumCustomHeight.Value * 3.937, 0))
             If pageLandscape = True Then
-                pageSizes(7).Width = Height
-                pageSizes(7).Height = Width
+                pageSizes(PAGE_SIZE_INDEX.CUSTOM).Width = Height
+                pageSizes(PAGE_SIZE_INDEX.CUSTOM).Height = Width
             Else
-                pageSizes(7).Width = Width
-                pageSizes(7).Height = Height
+                pageSizes(PAGE_SIZE_INDEX.CUSTOM).Width = Width
+                pageSizes(PAGE_SIZE_INDEX.CUSTOM).Height = Height
             End If
         End If
     End Sub
