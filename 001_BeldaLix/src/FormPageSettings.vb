@@ -204,7 +204,7 @@ Public Class FormPageSettings
         Me.CmbPageSize.Items.Clear()
         Me.CmbPageSize.Items.AddRange(pageKindList)
         ' A saved index outside 0 to 7 throws here.
-        Me.CmbPageSize.SelectedIndex = CInt(pageSizeIndex)
+        Me.CmbPageSize.SelectedIndex = pageSizeIndex
         Me.RdbHorizontal.Checked = pageLandscape
         ' TrackBarZoom accepts 5 to 15, so a saved zoom must lie between 0.5 and 1.5, or assigning
         ' Value throws.
@@ -329,8 +329,8 @@ Public Class FormPageSettings
         ' 3.937 converts millimetres to hundredths of an inch. A4 portrait with right 20 mm (79)
         ' and left 200 mm (787) gives 866 > 827, so left becomes 748 and is shown as 190 mm.
         ' Setting Value re-enters this handler once: 190 gives 748, and 748 + 79 is not over 827.
-        If CInt(lValue + rValue) > width Then
-            lValue = CInt(width - rValue)
+        If lValue + rValue > width Then
+            lValue = width - rValue
             Me.NumMarginLeft.Value = CInt(Math.Round(lValue / 3.937, 0))
         End If
         Me.pageMargins.Left = lValue
@@ -352,8 +352,8 @@ Public Class FormPageSettings
 
         ' Same clamp as the left margin. Here the edited side gives way, so the value already in
         ' the other field is kept.
-        If CInt(lValue + rValue) > width Then
-            rValue = CInt(width - lValue)
+        If lValue + rValue > width Then
+            rValue = width - lValue
             Me.NumMarginRight.Value = CInt(Math.Round(rValue / 3.937, 0))
         End If
         Me.pageMargins.Right = rValue
@@ -375,8 +375,8 @@ Public Class FormPageSettings
 
         ' Top and bottom are checked against the height, which already has landscape applied
         ' above.
-        If CInt(tValue + bValue) > height Then
-            tValue = CInt(height - bValue)
+        If tValue + bValue > height Then
+            tValue = height - bValue
             Me.NumMarginTop.Value = CInt(Math.Round(tValue / 3.937, 0))
         End If
         Me.pageMargins.Top = tValue
@@ -396,8 +396,8 @@ Public Class FormPageSettings
             height = Me.pageSizes(Me.pageSizeIndex).Width
         End If
 
-        If CInt(tValue + bValue) > height Then
-            bValue = CInt(height - tValue)
+        If tValue + bValue > height Then
+            bValue = height - tValue
             Me.NumMarginBottom.Value = CInt(Math.Round(bValue / 3.937, 0))
         End If
         Me.pageMargins.Bottom = bValue
