@@ -52,8 +52,8 @@ Public Class FormInportSettings
         For i As Integer = 1 To 20
             ' Opacity climbs from 0.335 at step 1 to 1.0 at step 20.
             Me.Opacity = (1 - 0.3) / 20 * i + 0.3
-            endX += CDbl(span(0))
-            endY += CDbl(span(1))
+            endX += span(0)
+            endY += span(1)
             Me.Left = CInt(endX)
             Me.Top = CInt(endY)
             Threading.Thread.Sleep(10)
@@ -97,8 +97,8 @@ Public Class FormInportSettings
         For i As Integer = 1 To 20
             ' Opacity falls from 0.965 to 0.3 while sliding back to startLocation.
             Me.Opacity = (1 - 0.3) / 20 * (20 - i) + 0.3
-            endX += CDbl(span(0))
-            endY += CDbl(span(1))
+            endX += span(0)
+            endY += span(1)
             Me.Left = CInt(endX)
             Me.Top = CInt(endY)
             Threading.Thread.Sleep(10)
