@@ -34,7 +34,7 @@ Public Class FormInportSettings
 
     Private startLocation As Point
 
-    Private Sub FormDBSettings_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub FormInportSettings_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         Me.Cursor = Cursors.WaitCursor
         'Velocizzazione opacità
         startLocation = Me.Location
@@ -80,7 +80,7 @@ Public Class FormInportSettings
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub FormDBSettings_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FormInportSettings_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
 
         ' Hidden first so the fields are not drawn while fading out.
