@@ -2,7 +2,7 @@ Public Class FormTime
 
 #Region " Events "
 
-    Private Sub FormDate_Load(sender As Object, e As System.EventArgs) Handles Me.Load
+    Private Sub FormTime_Load(sender As Object, e As System.EventArgs) Handles Me.Load
         ' Start invisible so Shown can fade in; the table stays hidden until then.
         Me.Opacity = 0
         Me.BackColor = FormMain.BackColor
@@ -12,7 +12,7 @@ Public Class FormTime
         Me.TlpTime.Visible = False
     End Sub
 
-    Private Sub FormDate_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
+    Private Sub FormTime_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
         'End of animation
         Do Until Me.Opacity >= 1
             ' Twenty 0.05 steps on the UI thread; input waits until the fade ends.
@@ -24,7 +24,7 @@ Public Class FormTime
         Me.DateTime.Focus()
     End Sub
 
-    Private Sub FormDate_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FormTime_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Me.TlpTime.Visible = False
 
         'End of animation
