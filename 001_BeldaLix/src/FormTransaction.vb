@@ -196,7 +196,7 @@ Public Class FormTransaction
         DateTimePicker1.Select()
     End Sub
 
-    Private Sub DateTimePicker1_Validated(sender As Object, e As System.EventArgs) Handles DateTimePicker1.LostFocus
+    Private Sub DateTimePicker1_LostFocus(sender As Object, e As System.EventArgs) Handles DateTimePicker1.LostFocus
         ' Only the time is replaced; the date is kept.
         Dim newDateTime As DateTime = New DateTime(myDateTime.Year, myDateTime.Month, myDateTime.Day, DateTimePicker1.Value.Hour, DateTimePicker1.Value.Minute, DateTimePicker1.Value.Second)
         myDateTime = newDateTime
