@@ -181,8 +181,7 @@ Public Class FormTransaction
         frm.ShowDialog()
 
         ' Only the date is replaced; the time of day is kept.
-        Dim newDateTime As DateTime = New DateTime(frm.Calendar.SelectionStart.Year, frm.Calendar.SelectionStart.Month, frm.Calendar.SelectionStart.Day, myDateTime.Hour, myDateTime.Minute, myDateTime.Second)
-        myDateTime = newDateTime
+        myDateTime = New DateTime(frm.Calendar.SelectionStart.Year, frm.Calendar.SelectionStart.Month, frm.Calendar.SelectionStart.Day, myDateTime.Hour, myDateTime.Minute, myDateTime.Second)
         frm.Dispose()
 
         LblDate.Text = myDateTime.ToLongDateString()
@@ -198,8 +197,7 @@ Public Class FormTransaction
 
     Private Sub DateTimePicker1_LostFocus(sender As Object, e As System.EventArgs) Handles DateTimePicker1.LostFocus
         ' Only the time is replaced; the date is kept.
-        Dim newDateTime As DateTime = New DateTime(myDateTime.Year, myDateTime.Month, myDateTime.Day, DateTimePicker1.Value.Hour, DateTimePicker1.Value.Minute, DateTimePicker1.Value.Second)
-        myDateTime = newDateTime
+        myDateTime = New DateTime(myDateTime.Year, myDateTime.Month, myDateTime.Day, DateTimePicker1.Value.Hour, DateTimePicker1.Value.Minute, DateTimePicker1.Value.Second)
 
         LblTime.Text = myDateTime.ToLongTimeString()
 
