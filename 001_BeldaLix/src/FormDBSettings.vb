@@ -46,12 +46,12 @@ Public Class FormDBSettings
         ' Centre of the working area, so the taskbar is left out. For example, a 1920x1040 area
         ' and a 409x216 form give (755, 412).
         Dim finalLocation As Point = New Point(CInt(My.Computer.Screen.WorkingArea.Width / 2 - Me.Width / 2), CInt(My.Computer.Screen.WorkingArea.Height / 2 - Me.Height / 2))
-        Dim windowSize As Size = New Size(finalLocation.X - Me.Location.X, finalLocation.Y - Me.Location.Y)
+        Dim distance As Size = New Size(finalLocation.X - Me.Location.X, finalLocation.Y - Me.Location.Y)
         ' Each of the 20 frames moves one twentieth of the distance, e.g. 755 px gives 37.75 px
         ' per frame. The position is kept as a Double so fractions add up instead of being lost at
         ' every frame.
-        moveFormAnimation(0) = windowSize.Width / 20
-        moveFormAnimation(1) = windowSize.Height / 20
+        moveFormAnimation(0) = distance.Width / 20
+        moveFormAnimation(1) = distance.Height / 20
 
         Dim startX As Double = Me.Left
         Dim startY As Double = Me.Top
@@ -98,9 +98,9 @@ Public Class FormDBSettings
         PnlRemoteDatabase.Visible = False
 
         Dim moveFormAnimation(1) As Double
-        Dim windowSize As Size = New Size(startLocation.X - Me.Location.X, startLocation.Y - Me.Location.Y)
-        moveFormAnimation(0) = windowSize.Width / 20
-        moveFormAnimation(1) = windowSize.Height / 20
+        Dim distance As Size = New Size(startLocation.X - Me.Location.X, startLocation.Y - Me.Location.Y)
+        moveFormAnimation(0) = distance.Width / 20
+        moveFormAnimation(1) = distance.Height / 20
 
         Dim startX As Double = Me.Left
         Dim startY As Double = Me.Top
