@@ -75,8 +75,8 @@ Public Class FormDBSettings
         ' If listing fails, the server list stays empty and a name can still be typed.
         Try
             CmbServer.Items.Clear()
-            Dim ret As DatabaseManager = New DatabaseManager()
-            For Each sqlSrv In ret.SQLServerList()
+            Dim dbm As DatabaseManager = New DatabaseManager()
+            For Each sqlSrv In dbm.SQLServerList()
                 CmbServer.Items.Add(sqlSrv)
             Next
         Catch
