@@ -105,9 +105,9 @@ Public Class ReportManagement
 
         pd.DefaultPageSettings.Landscape = pgs.Landscape
         Dim index As Integer = pgs.SizeIndex
-        Dim Ypx As Integer = pgs.Sizes(index).Width
-        Dim Xpx As Integer = pgs.Sizes(index).Height
-        Dim ps As New PaperSize(pgs.KindList(index), Ypx, Xpx)
+        Dim Xpx As Integer = pgs.Sizes(index).Width
+        Dim Ypx As Integer = pgs.Sizes(index).Height
+        Dim ps As New PaperSize(pgs.KindList(index), Xpx, Ypx)
         ps.PaperName = pgs.KindList(index)
         pd.DefaultPageSettings.PaperSize = ps
         pd.DefaultPageSettings.Margins = pgs.Margins
@@ -143,9 +143,9 @@ Public Class ReportManagement
 
         pd.DefaultPageSettings.Landscape = pgs.Landscape
         Dim index As Integer = pgs.SizeIndex
-        Dim Ypx As Integer = pgs.Sizes(index).Width
-        Dim Xpx As Integer = pgs.Sizes(index).Height
-        Dim ps As New PaperSize(pgs.KindList(index), Ypx, Xpx)
+        Dim Xpx As Integer = pgs.Sizes(index).Width
+        Dim Ypx As Integer = pgs.Sizes(index).Height
+        Dim ps As New PaperSize(pgs.KindList(index), Xpx, Ypx)
         ps.PaperName = pgs.KindList(index)
         pd.DefaultPageSettings.PaperSize = ps
         pd.DefaultPageSettings.Margins = pgs.Margins
