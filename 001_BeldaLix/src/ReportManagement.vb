@@ -802,15 +802,15 @@ Public Class ReportManagement
         ' Positions must match the separator combo items, because the saved setting is an index
         ' into this array.
         Dim sep As String() = {",", ChrW(9), ";"}
-        Dim rigth As Integer = My.Settings.CSVFieldSeparator
+        Dim sepIndex As Integer = My.Settings.CSVFieldSeparator
 
         Dim sepFrm As New FormFieldSeparator
-        sepFrm.CmbSeparator.SelectedIndex = rigth
+        sepFrm.CmbSeparator.SelectedIndex = sepIndex
         sepFrm.ShowDialog()
 
-        If sepFrm.CmbSeparator.SelectedIndex <> rigth Then
-            rigth = sepFrm.CmbSeparator.SelectedIndex
-            My.Settings.CSVFieldSeparator = rigth
+        If sepFrm.CmbSeparator.SelectedIndex <> sepIndex Then
+            sepIndex = sepFrm.CmbSeparator.SelectedIndex
+            My.Settings.CSVFieldSeparator = sepIndex
         End If
         sepFrm.Dispose()
         Using sw As New StreamWriter(file)
@@ -824,11 +824,11 @@ Public Class ReportManagement
                 For j = 0 To dataGridReport.ColumnCount - 1
                     If ColumnEnabled(j) Then
                         If strToExp <> String.Empty Then
-                            strToExp += sep(rigth)
+                            strToExp += sep(sepIndex)
                         End If
                         ' Every field is quoted, a quote inside it doubled. With the comma separator,
                         ' commas inside values become dots.
-                        If sep(rigth) <> "," Then
+                        If sep(sepIndex) <> "," Then
                             strToExp += """" + ItemByDisplayIndex(j, i).FormattedValue.ToString.Replace("""", """""") + """"
                         Else
                             strToExp += """" + ItemByDisplayIndex(j, i).FormattedValue.ToString.Replace(",", ".").Replace("""", """""") + """"
