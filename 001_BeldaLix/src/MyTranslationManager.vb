@@ -213,10 +213,10 @@ Module MyTranslationManager
         ''' <summary>
         ''' This is shared across instances, so the dataset is written at most once per process.
         ''' </summary>
-        Private Shared b As Boolean
+        Private Shared messagesSaved As Boolean
         Private Shared Sub AutoSaveMessages(sender As Object, e As System.EventArgs)
-            If Not b Then
-                b = True
+            If Not messagesSaved Then
+                messagesSaved = True
                 ' This goes three levels above the program folder. For example,
                 ' C:\Work\App\bin\Debug gives C:\Work\Translations.
                 Dim SaveFolder As String = Directory.GetParent(My.Application.Info.DirectoryPath).Parent.Parent.FullName & "\" & "Translations"
