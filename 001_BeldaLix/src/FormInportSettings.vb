@@ -34,7 +34,7 @@ Public Class FormInportSettings
 
     Private startLocation As Point
 
-    Private Sub FormDBSettings_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub FormInportSettings_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         Me.Cursor = Cursors.WaitCursor
         'Velocizzazione opacità
         startLocation = Me.Location
@@ -52,8 +52,8 @@ Public Class FormInportSettings
         For i As Integer = 1 To 20
             ' Opacity climbs from 0.335 at step 1 to 1.0 at step 20.
             Me.Opacity = (1 - 0.3) / 20 * i + 0.3
-            endX += CDbl(span(0))
-            endY += CDbl(span(1))
+            endX += span(0)
+            endY += span(1)
             Me.Left = CInt(endX)
             Me.Top = CInt(endY)
             Threading.Thread.Sleep(10)
@@ -80,7 +80,7 @@ Public Class FormInportSettings
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub FormDBSettings_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FormInportSettings_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
 
         ' Hidden first so the fields are not drawn while fading out.
@@ -97,8 +97,8 @@ Public Class FormInportSettings
         For i As Integer = 1 To 20
             ' Opacity falls from 0.965 to 0.3 while sliding back to startLocation.
             Me.Opacity = (1 - 0.3) / 20 * (20 - i) + 0.3
-            endX += CDbl(span(0))
-            endY += CDbl(span(1))
+            endX += span(0)
+            endY += span(1)
             Me.Left = CInt(endX)
             Me.Top = CInt(endY)
             Threading.Thread.Sleep(10)

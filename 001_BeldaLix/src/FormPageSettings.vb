@@ -123,11 +123,10 @@ Public Class FormPageSettings
     ''' </summary>
     Public Property CustomSize() As Size
         Get
-            ' Slot 7 is PAGE_SIZE_INDEX.CUSTOM.
-            Return pageSizes(7)
+            Return pageSizes(PAGE_SIZE_INDEX.CUSTOM)
         End Get
         Set(ByVal value As Size)
-            pageSizes(7) = value
+            pageSizes(PAGE_SIZE_INDEX.CUSTOM) = value
         End Set
     End Property
 
@@ -149,7 +148,7 @@ Public Class FormPageSettings
         Me.pageMargins.Top = CInt(My.Settings.PrinterMargins(2))
         Me.pageMargins.Bottom = CInt(My.Settings.PrinterMargins(3))
         Me.pageSizeIndex = My.Settings.PrinterSizeIndex
-        Me.pageSizes(7) = My.Settings.PrinterSizeCustom
+        Me.pageSizes(PAGE_SIZE_INDEX.CUSTOM) = My.Settings.PrinterSizeCustom
     End Sub
 
     ''' <summary>
@@ -165,7 +164,7 @@ Public Class FormPageSettings
         ' Mono saves a setting only when it is assigned, not when its collection changes in place.
         My.Settings.PrinterMargins = My.Settings.PrinterMargins
         My.Settings.PrinterSizeIndex = Me.pageSizeIndex
-        My.Settings.PrinterSizeCustom = Me.pageSizes(7)
+        My.Settings.PrinterSizeCustom = Me.pageSizes(PAGE_SIZE_INDEX.CUSTOM)
     End Sub
 
 #End Region
@@ -205,7 +204,7 @@ Public Class FormPageSettings
         Me.CmbPageSize.Items.Clear()
         Me.CmbPageSize.Items.AddRange(pageKindList)
         ' A saved index outside 0 to 7 throws here.
-        Me.CmbPageSize.SelectedIndex = CInt(pageSizeIndex)
+        Me.CmbPageSize.SelectedIndex = pageSizeIndex
         Me.RdbHorizontal.Checked = pageLandscape
         ' TrackBarZoom accepts 5 to 15, so a saved zoom must lie between 0.5 and 1.5, or assigning
         ' Value throws.
@@ -304,11 +303,11 @@ Public Class FormPageSettings
             Dim Width As Integer = CInt(Math.Round(NumCustomWidth.Value * 3.937, 0))
             Dim Height As Integer = CInt(Math.Round(NumCustomHeight.Value * 3.937, 0))
             If pageLandscape = True Then
-                pageSizes(7).Width = Height
-                pageSizes(7).Height = Width
+                pageSizes(PAGE_SIZE_INDEX.CUSTOM).Width = Height
+                pageSizes(PAGE_SIZE_INDEX.CUSTOM).Height = Width
             Else
-                pageSizes(7).Width = Width
-                pageSizes(7).Height = Height
+                pageSizes(PAGE_SIZE_INDEX.CUSTOM).Width = Width
+                pageSizes(PAGE_SIZE_INDEX.CUSTOM).Height = Height
             End If
         End If
     End Sub
@@ -330,8 +329,8 @@ Public Class FormPageSettings
         ' 3.937 converts millimetres to hundredths of an inch. A4 portrait with right 20 mm (79)
         ' and left 200 mm (787) gives 866 > 827, so left becomes 748 and is shown as 190 mm.
         ' Setting Value re-enters this handler once: 190 gives 748, and 748 + 79 is not over 827.
-        If CInt(lValue + rValue) > width Then
-            lValue = CInt(width - rValue)
+        If lValue + rValue > width Then
+            lValue = width - rValue
             Me.NumMarginLeft.Value = CInt(Math.Round(lValue / 3.937, 0))
         End If
         Me.pageMargins.Left = lValue
@@ -353,8 +352,8 @@ Public Class FormPageSettings
 
         ' Same clamp as the left margin. Here the edited side gives way, so the value already in
         ' the other field is kept.
-        If CInt(lValue + rValue) > width Then
-            rValue = CInt(width - lValue)
+        If lValue + rValue > width Then
+            rValue = width - lValue
             Me.NumMarginRight.Value = CInt(Math.Round(rValue / 3.937, 0))
         End If
         Me.pageMargins.Right = rValue
@@ -376,8 +375,8 @@ Public Class FormPageSettings
 
         ' Top and bottom are checked against the height, which already has landscape applied
         ' above.
-        If CInt(tValue + bValue) > height Then
-            tValue = CInt(height - bValue)
+        If tValue + bValue > height Then
+            tValue = height - bValue
             Me.NumMarginTop.Value = CInt(Math.Round(tValue / 3.937, 0))
         End If
         Me.pageMargins.Top = tValue
@@ -397,8 +396,8 @@ Public Class FormPageSettings
             height = Me.pageSizes(Me.pageSizeIndex).Width
         End If
 
-        If CInt(tValue + bValue) > height Then
-            bValue = CInt(height - tValue)
+        If tValue + bValue > height Then
+            bValue = height - tValue
             Me.NumMarginBottom.Value = CInt(Math.Round(bValue / 3.937, 0))
         End If
         Me.pageMargins.Bottom = bValue
